@@ -1,0 +1,210 @@
+Option Explicit On
+
+Partial Public Class Form10
+    Inherits System.Windows.Forms.Form
+
+    Private intHookProcHandle As Integer
+
+    Private Sub Form10_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' *** 繰り返し計算モードの場合のデータ表示用 **************
+        If NEWF = 999 Then Exit Sub
+        Me.Text = "小判形断面支保材構造計算結果" & " " & "(" & FilenameDir & ")"
+
+        '    **** DATA READ ******************************************
+
+        filenum = FreeFile()
+        ' Records are read by absolute 1-based record number, so every starting number below must
+        ' match the layout the file was written with. Gaps between blocks are skipped.
+        FileOpen(filenum, savefile, OpenMode.Random)
+        FileGet(filenum, TITLE, 1)
+        FileGet(filenum, ComName, 2)
+        For I = 0 To 46
+            J = I + 3
+            FileGet(filenum, D(I), J)
+        Next
+
+        J = 50
+        For I = 0 To 6
+            FileGet(filenum, L(I, 0), J)
+            FileGet(filenum, L(I, 1), J + 1)
+            FileGet(filenum, L(I, 2), J + 2)
+            J = J + 3
+        Next
+
+        J = 110
+        For I = 0 To 9
+            For I1 = 0 To 9
+                FileGet(filenum, DT(I, I1), J + I1)
+            Next
+            J = J + 10
+        Next
+
+        J = 220
+        For I = 0 To 9
+            FileGet(filenum, HS(I), J + I)
+        Next
+
+        J = 240
+        For I = 0 To 9
+            For I1 = 0 To 19
+                FileGet(filenum, H(I, I1), J + I1)
+            Next
+            J = J + 20
+        Next
+
+        J = 440
+        For I = 0 To 9
+            For I1 = 0 To 34
+                FileGet(filenum, SL(I, I1), J + I1)
+            Next
+            J = J + 35
+        Next
+
+        J = 800
+        For I = 0 To 9
+            For I1 = 0 To 2
+                FileGet(filenum, DOATU(I, I1), J + I1)
+            Next
+            J = J + 3
+        Next
+
+        J = 840
+        For I = 0 To 9
+            FileGet(filenum, SN(I), J + I)
+        Next
+
+        J = 850
+        For I = 0 To 10
+            FileGet(filenum, SB(I), J + I)
+        Next
+
+        J = 862
+        For I = 0 To 5
+            FileGet(filenum, HARANO(I), J + I)
+        Next
+
+        J = 870
+        For I = 0 To 9
+            For I1 = 0 To 19
+                FileGet(filenum, AIZ(I, I1), J + I1)
+            Next
+            J = J + 20
+        Next
+
+        J = 1080
+        For I = 0 To 9
+            For I1 = 0 To 49
+                FileGet(filenum, MN(I, I1), J + I1)
+            Next
+            J = J + 50
+        Next
+
+        J = 1590
+        For I = 0 To 15
+            For I1 = 0 To 11
+                FileGet(filenum, SX(I, I1), J + I1)
+            Next
+            J = J + 12
+        Next
+
+        J = 1790
+        For I = 0 To 9
+            For I1 = 0 To 9
+                FileGet(filenum, KIRI(I, I1), J + I1)
+            Next
+            J = J + 10
+        Next
+
+        J = 1900
+        For I = 0 To 14
+            FileGet(filenum, TATE(I), J + I)
+        Next
+
+        J = 1915
+        For I = 0 To 9
+            For I1 = 0 To 3
+                FileGet(filenum, LB(I, I1), J + I1)
+            Next
+            J = J + 4
+        Next
+
+        ' This is the largest block: 12 rows of 71 cover records 1960 to 2811.
+        J = 1960
+        For I = 0 To 11
+            For I1 = 0 To 70
+                FileGet(filenum, SIHO(I, I1), J + I1)
+            Next
+            J = J + 71
+        Next
+
+        J = 2820
+        For I = 0 To 3
+            For I1 = 0 To 9
+                FileGet(filenum, LAB(I, I1), J + I1)
+            Next
+            J = J + 10
+        Next
+
+        J = 2857
+        For I = 0 To 9
+            For I1 = 0 To 3
+                FileGet(filenum, RA(I, I1), J + I1)
+            Next
+            J = J + 4
+        Next
+
+        FileClose(filenum)
+
+        TextBoxCls()
+
+        '               **** DATA 作成 ***
+
+        I2 = CInt(D(9) - 1)
+        I3 = CInt(D(10) - 1)
+        I4 = CInt(D(9))
+        I5 = CInt(D(10))
+
+        TextBoxWrite()
+
+    End Sub
+
+    Private Sub Button1001_Click(sender As Object, e As EventArgs) Handles Button1001.Click
+
+        '     ***　表示の為の場合処理　***************
+        NEW5 = 9999
+        Dim IntCurThreadId As Integer
+        Dim CBTProcPtr As tagCBTProc
+        Dim IntAPIProcPtr As IntPtr
+
+        ' Index -6 is GWL_HINSTANCE, the module handle passed to the hook.
+        IntAPIProcPtr = GetWindowLong(Me.Handle, -6)
+        IntCurThreadId = GetCurrentThreadId()
+        CBTProcPtr = AddressOf CBTProc
+        ' Hook type 5 is WH_CBT, limited to this thread. It is installed before MsgBox so that
+        ' CBTProc sees the message box being created. If the hook returns 0, no box is shown and
+        ' the test below uses whatever Msg already holds.
+        intHookProcHandle = SetWindowsHookEx(5, CBTProcPtr, IntAPIProcPtr, IntCurThreadId)
+        If intHookProcHandle <> 0 Then
+            Msg = MsgBox("計算終了ＯＫ", MsgBoxStyle.YesNo)
+        End If
+        If Msg <> MsgBoxResult.No Then
+            Me.Visible = False
+            Me.DialogResult = DialogResult.OK
+            Dim frm As New Form1()
+            frm.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub Button1002_Click(sender As Object, e As EventArgs) Handles Button1002.Click
+        Msg = MsgBox("入出力選択画面に戻りますか", MsgBoxStyle.YesNo, "選択画面に戻る")
+        If Msg = MsgBoxResult.Yes Then
+            FileClose(filenum)
+            Me.Hide()
+            Exit Sub
+        End If
+        TextBoxCls()
+
+    End Sub
+
+
+End Class

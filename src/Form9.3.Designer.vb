@@ -1,0 +1,50 @@
+Partial Class Form9
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TextBox291 As TextBox
+    Friend WithEvents TextBox292 As TextBox
+    Friend WithEvents TextBox293 As TextBox
+    Friend WithEvents TextBox294 As TextBox
+    Friend WithEvents TextBox295 As TextBox
+    Friend WithEvents TextBox296 As TextBox
+    Friend WithEvents TextBox297 As TextBox
+    Friend WithEvents TextBox298 As TextBox
+    Friend WithEvents TextBox299 As TextBox
+    Friend WithEvents TextBox300 As TextBox
+    Friend WithEvents TextBox301 As TextBox
+    Friend WithEvents TextBox302 As TextBox
+    Friend WithEvents TextBox303 As TextBox
+    Friend WithEvents TextBox304 As TextBox
+    Friend WithEvents TextBox305 As TextBox
+    Friend WithEvents TextBox306 As TextBox
+    Friend WithEvents TextBox307 As TextBox
+    Friend WithEvents TextBox308 As TextBox
+    Friend WithEvents TextBox309 As TextBox
+    Friend WithEvents TextBox310 As TextBox
+    Friend WithEvents TextBox311 As TextBox
+    Friend WithEvents TextBox312 As TextBox
+    Friend WithEvents TextBox313 As TextBox
+    Friend WithEvents TextBox314 As TextBox
+    Friend WithEvents TextBox315 As TextBox
+    Friend WithEvents TextBox316 As TextBox
+    Friend WithEvents TextBox317 As TextBox
+    Friend WithEvents TextBox318 As TextBox
+    Friend WithEvents TextBox319 As TextBox
+    Friend WithEvents TextBox320 As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label80 As Label
+    Friend WithEvents Label81 As Label
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label84 As Label
+    Friend WithEvents Label86 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label94 As Label
+    Friend WithEvents TextBox71 As TextBox
+End Class
