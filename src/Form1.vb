@@ -72,7 +72,7 @@ Public Class Form1
         'カレントドライブとフォルダを取得
         '*******************************************
 
-        Drive = CurDir(0)
+        Drive = CurDir()(0)
         Folder = CurDir()
         APPATH = Application.StartupPath
         ' This working file in the program folder is where the input screens and calculations read
@@ -824,7 +824,7 @@ Last:
     End Sub
 
     Private Sub CurDrv()
-        Drive = CurDir(0)
+        Drive = CurDir()(0)
         Folder = CurDir()
     End Sub
 
@@ -918,7 +918,7 @@ Last:
         FileGet(filenum, FilenameDir, 2900, False)       'ファイル名称
         FileClose(filenum)
 
-        CurDrive = CurDir(0)   'カレントのドライブを取得
+        CurDrive = CurDir()(0)   'カレントのドライブを取得
         CurFolder = CurDir()   '現在のフォルダ名を取得
 
         Dim SaveFileDialog1 As New System.Windows.Forms.SaveFileDialog()

@@ -206,5 +206,20 @@ Partial Public Class Form10
 
     End Sub
 
+    ''' <summary>
+    ''' CBT hook procedure: once the message box is activated, the hook is removed.
+    ''' </summary>
+    Private Function CBTProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer
+        If nCode = HCBT_ACTIVATE Then
+            UnhookWindowsHookEx(intHookProcHandle)
+        End If
+        Return 0
+    End Function
+
+    Private Sub TextBoxCls()
+    End Sub
+
+    Private Sub TextBoxWrite()
+    End Sub
 
 End Class

@@ -460,10 +460,10 @@ Partial Public Class Form5
         End If
     End Sub
 
-    ''' <summary>
-    ''' Any instance of this delegate given to unmanaged code must stay referenced from managed code
-    ''' for as long as it can be called. Otherwise the garbage collector may free it.
-    ''' </summary>
-    Public Delegate Function tagCBTProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer
-
 End Class
+
+''' <summary>
+''' Any instance of this delegate given to unmanaged code must stay referenced from managed code
+''' for as long as it can be called. Otherwise the garbage collector may free it.
+''' </summary>
+Public Delegate Function tagCBTProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer

@@ -1,6 +1,27 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form5
     Inherits System.Windows.Forms.Form
 
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Button501 As Button
+    Friend WithEvents Button502 As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label601 As Label
     Friend WithEvents RadioButton17 As RadioButton
     Friend WithEvents RadioButton18 As RadioButton
     Friend WithEvents RadioButton15 As RadioButton

@@ -519,4 +519,39 @@ Partial Public Class Form5
 
     End Sub
 
+    Private intHookProcHandle As Integer
+
+    ''' <summary>
+    ''' CBT hook procedure: once the message box is activated, the hook is removed.
+    ''' </summary>
+    Private Function CBTProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer
+        If nCode = HCBT_ACTIVATE Then
+            UnhookWindowsHookEx(intHookProcHandle)
+        End If
+        Return 0
+    End Function
+
+    Private Sub TextBoxCls()
+        Dim N As Integer
+        For N = 1 To 60
+            With CType(Me.Controls.Find("TextBox" & N, True)(0), TextBox)
+                .Text = ""
+                .ForeColor = Color.Black
+            End With
+        Next
+        TextBox501.Text = ""
+    End Sub
+
+    Private Sub CheckedListBoxCls()
+        Dim N, K As Integer
+        For N = 1 To 20
+            With CType(Me.Controls.Find("CheckedListBox" & N, True)(0), CheckedListBox)
+                For K = 0 To .Items.Count - 1
+                    .SetItemChecked(K, False)
+                Next
+                .ClearSelected()
+            End With
+        Next
+    End Sub
+
 End Class

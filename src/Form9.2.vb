@@ -202,4 +202,24 @@ Partial Public Class Form9
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' CBT hook procedure: once the message box is activated, the hook is removed.
+    ''' </summary>
+    Private Function CBTProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As Integer) As Integer
+        If nCode = HCBT_ACTIVATE Then
+            UnhookWindowsHookEx(intHookProcHandle)
+        End If
+        Return 0
+    End Function
+
+    Private Sub TextBoxCls()
+        Dim N As Integer
+        For N = 1 To 320
+            With CType(Me.Controls.Find("TextBox" & N, True)(0), TextBox)
+                .Text = ""
+                .ForeColor = Color.Black
+            End With
+        Next
+    End Sub
+
 End Class

@@ -1,6 +1,173 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form9
     Inherits System.Windows.Forms.Form
 
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Button901 As Button
+    Friend WithEvents Button902 As Button
+    Friend WithEvents Button903 As Button
+    Friend WithEvents Button904 As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label45 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Label63 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label67 As Label
+    Friend WithEvents Label68 As Label
+    Friend WithEvents Label69 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label77 As Label
+    Friend WithEvents Label78 As Label
+    Friend WithEvents Label79 As Label
+    Friend WithEvents Label83 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents Label402 As Label
+    Friend WithEvents Label404 As Label
+    Friend WithEvents Label405 As Label
+    Friend WithEvents TextBox72 As TextBox
+    Friend WithEvents TextBox73 As TextBox
+    Friend WithEvents TextBox74 As TextBox
+    Friend WithEvents TextBox75 As TextBox
+    Friend WithEvents TextBox76 As TextBox
+    Friend WithEvents TextBox77 As TextBox
+    Friend WithEvents TextBox78 As TextBox
+    Friend WithEvents TextBox79 As TextBox
+    Friend WithEvents TextBox80 As TextBox
+    Friend WithEvents TextBox81 As TextBox
+    Friend WithEvents TextBox82 As TextBox
+    Friend WithEvents TextBox83 As TextBox
+    Friend WithEvents TextBox84 As TextBox
+    Friend WithEvents TextBox85 As TextBox
+    Friend WithEvents TextBox86 As TextBox
+    Friend WithEvents TextBox87 As TextBox
+    Friend WithEvents TextBox88 As TextBox
+    Friend WithEvents TextBox89 As TextBox
+    Friend WithEvents TextBox90 As TextBox
+    Friend WithEvents TextBox91 As TextBox
+    Friend WithEvents TextBox92 As TextBox
+    Friend WithEvents TextBox115 As TextBox
+    Friend WithEvents TextBox116 As TextBox
+    Friend WithEvents TextBox117 As TextBox
+    Friend WithEvents TextBox126 As TextBox
+    Friend WithEvents TextBox127 As TextBox
+    Friend WithEvents TextBox128 As TextBox
+    Friend WithEvents TextBox129 As TextBox
+    Friend WithEvents TextBox130 As TextBox
+    Friend WithEvents TextBox131 As TextBox
+    Friend WithEvents TextBox132 As TextBox
+    Friend WithEvents TextBox133 As TextBox
+    Friend WithEvents TextBox134 As TextBox
+    Friend WithEvents TextBox135 As TextBox
+    Friend WithEvents TextBox136 As TextBox
+    Friend WithEvents TextBox137 As TextBox
+    Friend WithEvents TextBox138 As TextBox
+    Friend WithEvents TextBox139 As TextBox
+    Friend WithEvents TextBox140 As TextBox
+    Friend WithEvents TextBox141 As TextBox
+    Friend WithEvents TextBox142 As TextBox
+    Friend WithEvents TextBox143 As TextBox
+    Friend WithEvents TextBox144 As TextBox
+    Friend WithEvents TextBox145 As TextBox
+    Friend WithEvents TextBox146 As TextBox
+    Friend WithEvents TextBox147 As TextBox
+    Friend WithEvents TextBox148 As TextBox
+    Friend WithEvents TextBox149 As TextBox
+    Friend WithEvents TextBox150 As TextBox
+    Friend WithEvents TextBox151 As TextBox
+    Friend WithEvents TextBox152 As TextBox
+    Friend WithEvents TextBox153 As TextBox
+    Friend WithEvents TextBox154 As TextBox
+    Friend WithEvents TextBox155 As TextBox
+    Friend WithEvents TextBox156 As TextBox
+    Friend WithEvents TextBox157 As TextBox
+    Friend WithEvents TextBox158 As TextBox
+    Friend WithEvents TextBox159 As TextBox
+    Friend WithEvents TextBox160 As TextBox
+    Friend WithEvents TextBox161 As TextBox
+    Friend WithEvents TextBox162 As TextBox
+    Friend WithEvents TextBox163 As TextBox
+    Friend WithEvents TextBox164 As TextBox
+    Friend WithEvents TextBox165 As TextBox
+    Friend WithEvents TextBox166 As TextBox
+    Friend WithEvents TextBox167 As TextBox
+    Friend WithEvents TextBox168 As TextBox
+    Friend WithEvents TextBox169 As TextBox
     Friend WithEvents TextBox118 As TextBox
     Friend WithEvents TextBox119 As TextBox
     Friend WithEvents TextBox120 As TextBox

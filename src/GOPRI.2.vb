@@ -516,35 +516,8 @@ Partial Public Class GOPRI
         SOIL(5) = "軟岩CH"
         SOIL(6) = "硬岩Ｂ"
         SOIL(7) = "硬岩Ａ"
-        ' LINERP entries 7 and 8 repeat the texts of entries 1 and 5, and entries 9 and 10 are
-        ' equal. The index, not the text, tells them apart.
-        LINERP(0) = "t=2.7㎜"
-        LINERP(1) = "t=3.2㎜"
-        LINERP(2) = "t=4.0㎜"
-        LINERP(3) = "t=4.5㎜"
-        LINERP(4) = "t=5.3㎜"
-        LINERP(5) = "t=6.0㎜"
-        LINERP(6) = "t=7.0㎜"
-        LINERP(7) = "t=3.2㎜"
-        LINERP(8) = "t=6.0㎜"
-        LINERP(9) = "B=175㎜"
-        LINERP(10) = "B=175㎜"
-        HRING(0) = "H-100×100×6/8"
-        HRING(1) = "H-125×125×6.5/9"
-        HRING(2) = "H-150×150×7/10"
-        HRING(3) = "H-175×175×7.5/11"
-        HRING(4) = "H-200×200×8/12"
-        HRING(5) = "H-250×250×9/14"
-        HRING(6) = "H-300×300×10/15"
-        HRING(7) = "H-350×350×12/19"
-        HRING(8) = "H-400×400×13/21"
-        HRING(9) = "H-200×200×8/12孔"
-        HRING(10) = "H-250×250×9/14孔"
-        HRING(11) = "H-300×300×10/15孔"
-        HRING(12) = "H-350×350×12/19孔"
-        HRING(13) = "H-400×400×13/21孔"
-        HRING(14) = "H-500×500×25/25孔"
-        HRING(15) = "H-502×475×25/25孔"
+        LINERPDATA()
+        HRINGDATA()
         ' The tab stops are 16 apart starting at 100.
         TABSET(0) = 100
         TABSET(1) = 116

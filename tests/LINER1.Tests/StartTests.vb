@@ -1,0 +1,15 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub LoginScreenLoadsOnAFreshWorkingFileWithTheTrialMessage()
+        Fresh.Start()
+        Using answers As New Dialogs("OK", "OK", "OK", Function() KEY_(0)), login As New LoginForm1()
+            login.Show()
+            Application.DoEvents()
+            Assert.True(login.Visible)
+            Assert.Contains(answers.Seen, Function(s) s.StartsWith("試用期間内です。試用期間残り:　30 日です"))
+            Assert.Equal(KEY_(0), KARIPW)
+        End Using
+    End Sub
+
+End Class
