@@ -492,10 +492,6 @@ Public Class Form1
 
                 filenum = FreeFile() 'ファイル番号の取得
                 filename = OpenFileDialog1.FileName
-                ' The copy happens before the file is read. If reading fails below, the working
-                ' file already holds the chosen project.
-                FileCopy(filename, savefile)
-
                 MsgBox("OPEN コピー元" + filename + vbLf + "コピー先" + savefile)
                 FilenameDir1 = System.IO.Path.GetFileName(filename)
 
@@ -518,6 +514,10 @@ Public Class Form1
                 FilePut(filenum, FilenameDir1, 2899, False)       'ファイル名称
                 FilePut(filenum, filename, 2898, False)       'ファイル名称
                 FilePut(filenum, filename, 834, False)       'ファイル名称
+                ' The registration values of this machine go with the copy into the working file.
+                FilePut(filenum, UserID, 835, False)
+                FilePut(filenum, Login, 836)
+                FilePut(filenum, KARIPW, 837, False)
 
                 MsgBox("書き込みファイル名" + filename)
 
@@ -693,6 +693,8 @@ Public Class Form1
                 Next
 
                 FileClose(filenum)
+                ' The working file becomes a copy of the project, names included.
+                FileCopy(filename, savefile)
 
             Catch
 
@@ -871,6 +873,7 @@ Last:
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         DialogResult = DialogResult.OK
+        Me.Visible = False
         Dim Form1 As New LoginForm1()
         Form1.ShowDialog()
     End Sub
@@ -900,10 +903,9 @@ Last:
         J = 3
 
         '基本データ
-        For I = 0 To 831
-            J = I + 3
-            ' R(I) receives record I+3 here, so after this loop R(0) holds record 3.
-            FileGet(filenum, R(I), J) 'データの読み込み
+        For I = 3 To 833
+            ' R(I) receives record I, as it does from record 838 onward.
+            FileGet(filenum, R(I), I) 'データの読み込み
         Next
 
         FileGet(filenum, UserID, 835, False)       'ユーザー登録情報（１）：ＩＤナンバー
@@ -1074,11 +1076,11 @@ Last:
             '"座屈長データ"
 
             J = 1915
-            For I = 0 To 5
-                For I1 = 0 To 6
+            For I = 0 To 9
+                For I1 = 0 To 3
                     FilePut(filenum, LB(I, I1), J + I1)
                 Next
-                J = J + 7
+                J = J + 4
             Next
 
             '支保工規格

@@ -124,10 +124,13 @@ Public Class Form2
     End Sub
 
     Private Sub Button202_Click(sender As Object, e As EventArgs) Handles Button202.Click
-        ' No (7) closes the form. Yes clears the choices for fresh entry.
+        ' No (7) leaves the form for the main menu, as OK does. Yes clears the choices for fresh entry.
         Msg = MsgBox("データ再入力", MsgBoxStyle.YesNo, "データ入力")
         If Msg = 7 Then
-            Me.Close()
+            Me.Visible = False
+            Me.DialogResult = DialogResult.OK
+            Dim form_1 As New Form1
+            form_1.ShowDialog()
             Exit Sub
         End If
         If (Me.TextBox201.CanUndo) Then

@@ -289,7 +289,10 @@ Module Module1
     Public PLANSIZEX As Integer
     Public PLANSIZEY As Integer
     Public XMAX, YMAX, XMAX2, YMAX2, SSCALE, XSCALE, YSCALE As Double
-    Public NEWF As Integer
+    ''' <summary>
+    ''' 999 while no project file has been created or opened.
+    ''' </summary>
+    Public NEWF As Integer = 999
     Public NEW1, NEW2, NEW3, NEW4, NEW5, NEW6 As Integer
     Public NEW7 As Integer
     Public OLD As Integer

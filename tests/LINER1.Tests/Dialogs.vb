@@ -1,10 +1,9 @@
-Imports System.Collections.Generic
-Imports System.Reflection
 
 ''' <summary>
 ''' Answers the program's modal MsgBox and InputBox windows while a real handler runs: each box
 ''' takes the next answer (a button's text, or the text typed into an InputBox); with no answer
 ''' left, a box is closed with its first button. The texts of the boxes seen are kept in Seen.
+''' A main menu that a screen opens modally is closed as it appears.
 ''' </summary>
 Friend NotInheritable Class Dialogs
     Implements IDisposable
@@ -23,17 +22,25 @@ Friend NotInheritable Class Dialogs
 
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
         For Each f As Form In Application.OpenForms
-            ' Mono's MsgBox is a MessageBoxForm; its InputBox is a plain Form with a Label and a TextBox.
-            If Not f.Visible OrElse Not (f.GetType().Name.Contains("MessageBox") OrElse f.GetType() Is GetType(Form)) Then Continue For
+            ' Mono's MsgBox is a MessageBoxForm, its file dialogs a DialogForm, and its InputBox a
+            ' plain Form with a Label and a TextBox.
+            Dim kind = f.GetType().Name
+            If f.Visible AndAlso f.Modal AndAlso TypeOf f Is Form1 Then
+                ' A screen's OK or back path opens the main menu modally: it is closed again.
+                Seen.Add("(Form1)")
+                f.Close()
+                Exit For
+            End If
+            If Not f.Visible OrElse Not (kind.Contains("MessageBox") OrElse kind = "DialogForm" OrElse f.GetType() Is GetType(Form)) Then Continue For
             Seen.Add(If(Field(f, "msgbox_text"), Controls(f).OfType(Of Label)().Select(Function(x) x.Text).FirstOrDefault()) & "")
             Dim answer = If(Answers.Count > 0, Answers.Dequeue()(), Nothing)
-            Dim box = Controls(f).OfType(Of TextBox)().FirstOrDefault()
-            If box IsNot Nothing Then
-                box.Text = answer
-                answer = Nothing
+            Dim entry = Controls(f).FirstOrDefault(Function(x) TypeOf x Is TextBox OrElse (x.GetType() Is GetType(ComboBox) AndAlso CType(x, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+            If entry IsNot Nothing Then
+                entry.Text = answer
+                answer = If(kind = "DialogForm" AndAlso answer = "", "Cancel", Nothing)
             End If
             Dim buttons = Controls(f).OfType(Of Button)().ToList()
-            Dim button = If(buttons.FirstOrDefault(Function(b) answer IsNot Nothing AndAlso b.Text.Replace("&", "") = answer), buttons.FirstOrDefault())
+            Dim button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(answer, "")), If(buttons.FirstOrDefault(Function(b) {"OK", "Save", "Open"}.Contains(b.Text)), buttons.FirstOrDefault()))
             button.PerformClick()
             Exit For
         Next
