@@ -63,6 +63,7 @@ Public Class Form16
                 FilePut(filenum, KARIPW, 837, False)
                 FileClose(filenum)
             ElseIf PW2 = 0 Then
+                KEY001 = Password
                 RegWritePASS()
             End If
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -79,7 +80,7 @@ Public Class Form16
         Msg = MsgBox("ユーザー登録をキャンセルします", MsgBoxStyle.YesNo, "ユーザー登録のキャンセル")
         If Msg = vbYes Then
             MsgBox("ユーザーを入力しない選択をしましたので終了します。")
-            Me.Close()
+            End
         End If
     End Sub
 
@@ -185,8 +186,10 @@ Public Class Form16
     Private Sub RegWritePASS()
         'レジストリへの書き込み
         'キーを開く
-        Dim regkey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\SampleVendor\LINER1")
+        Dim regkey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Contoso\LINER1")
         '開くキーがない場合は新しく作られる
+        '正規キー未登録のときは LoginForm1.RegReadPASS と同じ "*****"
+        If KEY001 Is Nothing Then KEY001 = "*****"
         'Stringをbyte配列に変換
         Dim bs As Byte() = System.Text.Encoding.GetEncoding("Unicode").GetBytes(KEY001)
         '（4）値を書き込む

@@ -171,6 +171,10 @@ TEST3:
         top.ShowDialog()
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Visible = False
+        Me.DialogResult = DialogResult.OK
+        Dim top As Form = New Form1
+        top.ShowDialog()
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Visible = False
@@ -189,9 +193,8 @@ TEST3:
             Me.Visible = False
             Exit Sub
         End If
-        ' The stored key is raw bytes decoded as UTF-16. The registry key must exist, otherwise
-        ' GetValue is called on Nothing and throws.
-        Dim ValKEY001 As Byte() = Registry.CurrentUser.OpenSubKey("Software\Taro\LINE1", False).GetValue("LINER01Key")
+        ' The stored key is raw bytes decoded as UTF-16, under the name Form16 writes and LoginForm1 reads.
+        Dim ValKEY001 As Byte() = Registry.CurrentUser.OpenSubKey("Software\Contoso\LINER1", False).GetValue("LINER1Key")
         KEY001 = System.Text.Encoding.GetEncoding("Unicode").GetString(ValKEY001)
         TextBoxUser04.Text = KEY001
         Timer1.Enabled = True

@@ -608,7 +608,7 @@ Public Class LoginForm1
 
     End Sub
 
-    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
 
         If e.KeyChar = ChrW(Keys.Return) Then
             '入力されたキーがエンターキーだった時
@@ -618,7 +618,7 @@ Public Class LoginForm1
 
     End Sub
 
-    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox2.KeyPress
 
         If e.KeyChar = ChrW(Keys.Return) Then
             '入力されたキーがエンターキーだった時
