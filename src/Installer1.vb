@@ -59,6 +59,7 @@ Imports System.Data.SqlClient
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
     Public Overrides Sub Install(ByVal stateSaver As System.Collections.IDictionary)
+        MyBase.Install(stateSaver)
         ' The timer is enabled before the install step runs.
         Timer1.Enabled = True
         Button2_Click()
@@ -67,6 +68,7 @@ Imports System.Data.SqlClient
 #Region "Code Load"
 
     Private Sub Button2_Click()
+        RegistryDate()
     End Sub
 
     Private Sub RegistryDateAlpha()
@@ -75,7 +77,19 @@ Imports System.Data.SqlClient
     Private Sub LoadingDateCheckALPHACreater()
     End Sub
 
+    ''' <summary>
+    ''' 試用期間 (Key01 開始日, Key02 終了日 = 30 日後) を LoginForm1.StartEndDate と同じ形で登録する。
+    ''' 登録済みのときはそのまま (再インストールで試用期間を始め直さない)。
+    ''' </summary>
     Private Sub RegistryDate()
+        Dim regkey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Contoso\LINER1")
+        If regkey.GetValue("Key02") Is Nothing Then
+            DateTimeStrX00001 = Today.Date.ToString("yyyyMMdd")
+            DateTimeStrY00001 = DateAdd("d", 30, Today.Date).ToString("yyyyMMdd")
+            regkey.SetValue("Key01", System.Text.Encoding.GetEncoding("Unicode").GetBytes(DateTimeStrX00001))
+            regkey.SetValue("Key02", System.Text.Encoding.GetEncoding("Unicode").GetBytes(DateTimeStrY00001))
+        End If
+        regkey.Close()
     End Sub
 
     Private Sub Button3_Click()
