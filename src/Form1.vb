@@ -1178,7 +1178,12 @@ Last:
         ' The PDF next to the program is opened with whatever the shell has registered for .pdf.
         myProcess.FileName = HELPPATH  '開くファイル名
         myProcess.UseShellExecute = True
-        System.Diagnostics.Process.Start(myProcess)
+        Try
+            System.Diagnostics.Process.Start(myProcess)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono はファイルを関連付けで開けないので xdg-open に渡す
+            System.Diagnostics.Process.Start("xdg-open", """" & HELPPATH.Replace("\", "/") & """")
+        End Try
 
     End Sub
 
