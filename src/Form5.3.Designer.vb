@@ -1480,11 +1480,10 @@ Partial Class Form5
         'CheckedListBox15
         '
         Me.CheckedListBox15.FormattingEnabled = True
-        Me.CheckedListBox15.Items.AddRange(New Object() {"H-100*100*6/8", "H-125*125*6.5/9", "H-150*150*7/10", "H-175*175*7.5/11", "H-200*200*8/12", "H-200*200*8/12孔", "H-250*250*9/14", "H-250*250*9/14孔", "H-300*300*10/15", "H-300*300*10/15孔", "H-350*350*12/19", "H-350*350*12/19孔", "H-400*400*13/21", "H-400*400*13/21孔", "H-500*500*25/25孔", "H-502*475*25/25孔"})
+        Me.CheckedListBox15.Items.AddRange(New Object() {"H-100*100*6/8", "H-125*125*6.5/9", "H-150*150*7/10", "H-175*175*7.5/11", "H-200*200*8/12", "H-250*250*9/14", "H-300*300*10/15", "H-350*350*12/19", "H-400*400*13/21", "H-200*200*8/12孔", "H-250*250*9/14孔", "H-300*300*10/15孔", "H-350*350*12/19孔", "H-400*400*13/21孔", "H-500*500*25/25孔", "H-502*475*25/25孔"})
         Me.CheckedListBox15.Location = New System.Drawing.Point(287, 302)
         Me.CheckedListBox15.Name = "CheckedListBox15"
         Me.CheckedListBox15.Size = New System.Drawing.Size(174, 34)
-        Me.CheckedListBox15.Sorted = True
         Me.CheckedListBox15.TabIndex = 312
         '
         'CheckedListBox16
@@ -1499,11 +1498,10 @@ Partial Class Form5
         'CheckedListBox17
         '
         Me.CheckedListBox17.FormattingEnabled = True
-        Me.CheckedListBox17.Items.AddRange(New Object() {"H-100*100*6/8", "H-125*125*6.5/9", "H-150*150*7/10", "H-175*175*7.5/11", "H-200*200*8/12", "H-200*200*8/12孔", "H-250*250*9/14", "H-250*250*9/14孔", "H-300*300*10/15", "H-300*300*10/15孔", "H-350*350*12/19", "H-350*350*12/19孔", "H-400*400*13/21", "H-400*400*13/21孔", "H-500*500*25/25孔", "H-502*475*25/25孔"})
+        Me.CheckedListBox17.Items.AddRange(New Object() {"H-100*100*6/8", "H-125*125*6.5/9", "H-150*150*7/10", "H-175*175*7.5/11", "H-200*200*8/12", "H-250*250*9/14", "H-300*300*10/15", "H-350*350*12/19", "H-400*400*13/21", "H-200*200*8/12孔", "H-250*250*9/14孔", "H-300*300*10/15孔", "H-350*350*12/19孔", "H-400*400*13/21孔", "H-500*500*25/25孔", "H-502*475*25/25孔"})
         Me.CheckedListBox17.Location = New System.Drawing.Point(287, 370)
         Me.CheckedListBox17.Name = "CheckedListBox17"
         Me.CheckedListBox17.Size = New System.Drawing.Size(174, 34)
-        Me.CheckedListBox17.Sorted = True
         Me.CheckedListBox17.TabIndex = 314
         '
         'CheckedListBox18

@@ -125,6 +125,70 @@ Partial Public Class Form5
         RadioButton19.BackColor = Color.LightGray
     End Sub
 
+    ''' <summary>
+    ''' Same pattern as RadioButton17_Click and RadioButton18_Click for sections 1 to 8: the odd
+    ''' RadioButton(2k − 1) (有り) opens and the even RadioButton(2k) (無し) locks CheckedListBox(10 + k),
+    ''' TextBox(2k) and, when D(0) is 2, TextBox(4k + 17) to TextBox(4k + 20).
+    ''' </summary>
+    Private Sub RadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton1.Click, RadioButton2.Click, RadioButton3.Click, RadioButton4.Click, RadioButton5.Click, RadioButton6.Click, RadioButton7.Click, RadioButton8.Click, RadioButton9.Click, RadioButton10.Click, RadioButton11.Click, RadioButton12.Click, RadioButton13.Click, RadioButton14.Click, RadioButton15.Click
+        Dim N As Integer = Val(Mid(sender.Name, 12))
+        Dim K As Integer = (N + 1) \ 2
+        Dim Ari As Boolean = (N Mod 2 = 1)
+        Dim Chosen As RadioButton = Me.Controls("RadioButton" & N)
+        Dim Other As RadioButton = Me.Controls("RadioButton" & If(Ari, N + 1, N - 1))
+        Chosen.Checked = True
+        Chosen.FlatStyle = FlatStyle.Popup
+        Other.Checked = False
+        Other.FlatStyle = FlatStyle.Standard
+        Me.Controls("CheckedListBox" & 10 + K).Enabled = Ari
+        Me.Controls("TextBox" & 2 * K).Enabled = Ari
+        For N = 4 * K + 17 To 4 * K + 20
+            Me.Controls("TextBox" & N).Enabled = Ari And D(0) = 2
+        Next
+        Chosen.BackColor = Color.Aqua
+        Other.BackColor = Color.LightGray
+    End Sub
+
+    ''' <summary>
+    ''' The Enter key moves on, as LoginForm1.TextBox1_KeyPress does: along the section's row
+    ''' (depth, liner plate, ring, spacing, joints) and from its last open box to the next
+    ''' section's depth, after the tenth section to OK.
+    ''' </summary>
+    Private Sub Box_KeyPress(sender As Object, e As KeyPressEventArgs) Handles CheckedListBox11.KeyPress, CheckedListBox12.KeyPress, CheckedListBox13.KeyPress, CheckedListBox14.KeyPress, CheckedListBox15.KeyPress, CheckedListBox16.KeyPress, CheckedListBox17.KeyPress, CheckedListBox18.KeyPress, CheckedListBox19.KeyPress, CheckedListBox20.KeyPress,
+            TextBox2.KeyPress, TextBox3.KeyPress, TextBox4.KeyPress, TextBox6.KeyPress, TextBox7.KeyPress, TextBox8.KeyPress, TextBox9.KeyPress, TextBox10.KeyPress, TextBox11.KeyPress, TextBox12.KeyPress, TextBox13.KeyPress, TextBox14.KeyPress, TextBox15.KeyPress, TextBox16.KeyPress,
+            TextBox18.KeyPress, TextBox19.KeyPress, TextBox20.KeyPress, TextBox55.KeyPress, TextBox56.KeyPress, TextBox57.KeyPress, TextBox58.KeyPress, TextBox59.KeyPress, TextBox60.KeyPress
+        If e.KeyChar = ChrW(Keys.Return) Then
+            '入力されたキーがエンターキーだった時
+            Dim Nxt As String
+            If TypeOf sender Is CheckedListBox Then
+                Nxt = "TextBox" & 2 * (Val(Mid(sender.Name, 15)) - 10)          ' 補強リング → 間隔
+            Else
+                Dim N As Integer = Val(Mid(sender.Name, 8))
+                If N <= 20 AndAlso N Mod 2 = 1 Then
+                    Nxt = "CheckedListBox" & (N + 1) \ 2                         ' 深さ → ライナープレート
+                ElseIf N <= 20 AndAlso Me.Controls("TextBox" & 2 * N + 17).Enabled Then
+                    Nxt = "TextBox" & 2 * N + 17                                 ' 間隔 → 継手
+                ElseIf N > 20 AndAlso (N - 20) Mod 4 <> 0 Then
+                    Nxt = "TextBox" & N + 1
+                Else
+                    Nxt = "TextBox" & If(N <= 20, N, (N - 20) \ 2) + 1          ' 次の断面の深さ
+                End If
+            End If
+            If Nxt = "TextBox21" Then Nxt = "Button501"
+            Me.Controls(Nxt).Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' キャンセル: nothing is saved; the form is left for the main menu as OK leaves it.
+    ''' </summary>
+    Private Sub Button502_Click(sender As Object, e As EventArgs) Handles Button502.Click
+        Me.Visible = False
+        Me.DialogResult = DialogResult.OK
+        Dim frm As New Form1()
+        frm.ShowDialog()
+    End Sub
+
 
 
 

@@ -193,12 +193,28 @@ Partial Public Class Form9
         Msg = MsgBox("データ再入力", MsgBoxStyle.YesNo, "データ再入力")
         If Msg = vbYes Then
             FileClose(filenum)
-            Me.Close()
+            Me.Visible = False
+            Me.DialogResult = DialogResult.OK
+            Dim frm As New Form1()
+            frm.ShowDialog()
         Else
             TextBoxCls()
         End If
 
         Exit Sub
+    End Sub
+
+    Private Sub Button904_Click(sender As Object, e As EventArgs) Handles Button904.Click
+        '断面の変更（ライナープレート構造の設定へ、Form1.Button104 と同じ）
+        filenum = FreeFile()
+        FileOpen(filenum, savefile, OpenMode.Random)
+        FileGet(filenum, D(0), 3)
+        FileClose(filenum)
+
+        Me.DialogResult = DialogResult.OK
+        Me.Visible = False
+        Dim Form5 As New Form5()
+        Form5.ShowDialog()
     End Sub
 #End Region
 

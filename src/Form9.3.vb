@@ -303,9 +303,9 @@ Partial Public Class Form9
 			MMAX = 0
 			RMAX = 0
 			QMAX = 0
-			MN(I, 37) = CDbl(SL(I, 0) * D(3) / 2)
-			MN(I, 38) = CDbl(SL(I, 0) * D(3) / 2 * (0.01 * D(3) / 2) / (1 - SL(I, 0) / (SL(I, 2) * 1)))
 			For I = 0 To I3
+				MN(I, 37) = CDbl(SL(I, 0) * D(3) / 2)
+				MN(I, 38) = CDbl(SL(I, 0) * D(3) / 2 * (0.01 * D(3) / 2) / (1 - SL(I, 0) / (SL(I, 2) * 1)))
 				' MN(I,26) is −SL(I,0)·D(45)²/12, the fixed-end moment of one span under a uniform
 				' SL(I,0). For example, SL(I,0) = 10 and D(45) = 2 give −3.333.
 				MN(I, 26) = -SL(I, 0) * D(45) ^ 2 / 12

@@ -441,7 +441,6 @@ Partial Class Form9
         'Button902
         '
         Me.Button902.BackColor = System.Drawing.SystemColors.Control
-        Me.Button902.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button902.Location = New System.Drawing.Point(761, 42)
         Me.Button902.Name = "Button902"
         Me.Button902.Size = New System.Drawing.Size(88, 25)
@@ -452,7 +451,6 @@ Partial Class Form9
         'Button901
         '
         Me.Button901.BackColor = System.Drawing.SystemColors.Control
-        Me.Button901.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button901.Location = New System.Drawing.Point(761, 12)
         Me.Button901.Name = "Button901"
         Me.Button901.Size = New System.Drawing.Size(88, 24)
