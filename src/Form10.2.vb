@@ -198,7 +198,7 @@ Partial Public Class Form10
         If D(2) = 1 Then
             P15 = 0
             For I = 0 To I2
-                P15 = P15 + DT(I, 6) * DT(I, 2) * DT(I, 3)
+                P15 = P15 + DT(I, 6) * DT(I, 2)
             Next
             For I = 0 To I3
                 J99 = SB(I) - 1
@@ -226,6 +226,7 @@ Partial Public Class Form10
                         T2 = KIRI(I, 0) - T1
                         P = P + T2 * DT(J, 2)
                     End If
+                    KIRI(I, 6) = P
                     SIHO(I, 70) = DT(J99, 3) * (KIRI(I, 6) + Q) - DT(J99, 9)
                 End If
             Next
@@ -240,7 +241,6 @@ Partial Public Class Form10
                 SIHO(11, 70) = DT(J9, 3) * (DOATU(J9, 0) + DT(J9, 2) * (D(26) - HS(J9 - 1)))
             End If
         Else
-            J99 = SB(I) - 1
             If D(1) = 3 Then
                 ' This is the total load over depth D(26), and D(26) must be nonzero here. For
                 ' example, DT(0,3) = 0.3, DT(0,8) = 1 and D(26) = 10 give (0.3 - 0.1)·100/2 = 10.
@@ -252,6 +252,7 @@ Partial Public Class Form10
                 D(19) = 3 * (3 - 4 * D(17)) ^ 2 * D(16) / (4 * (2 - 3 * D(17)) * D(26))
                 '
                 For I = 0 To I3
+                    J99 = SB(I) - 1
                     ' Let z = KIRI(I,5) and H = D(26). This quadratic integrates to exactly D(16)
                     ' from 0 to H for any D(17), because 12(3a-2)/3 + 6(3-4a)/2 = 1. With a = 0.55
                     ' it becomes (-4.2 z²/H³ + 4.8 z/H²)·D(16), which is zero at the surface and
@@ -262,6 +263,7 @@ Partial Public Class Form10
                 '
             Else
                 For I = 0 To I3
+                    J99 = SB(I) - 1
                     If SB(I) = 1 Then
                         SIHO(I, 70) = DT(0, 3) * (DT(0, 2) * KIRI(I, 5) + Q) - DT(0, 9)
                         KIRI(I, 6) = DT(0, 2) * KIRI(I, 5)

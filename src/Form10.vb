@@ -199,7 +199,10 @@ Partial Public Class Form10
         Msg = MsgBox("入出力選択画面に戻りますか", MsgBoxStyle.YesNo, "選択画面に戻る")
         If Msg = MsgBoxResult.Yes Then
             FileClose(filenum)
-            Me.Hide()
+            Me.Visible = False
+            Me.DialogResult = DialogResult.OK
+            Dim frm As New Form1()
+            frm.ShowDialog()
             Exit Sub
         End If
         TextBoxCls()
@@ -217,9 +220,51 @@ Partial Public Class Form10
     End Function
 
     Private Sub TextBoxCls()
+        Dim N, K As Integer
+        For N = 0 To 10
+            For K = 0 To 13
+                TextBoxKEKKA(N, K).Text = ""
+                TextBoxKEKKA(N, K).ForeColor = Color.Black
+            Next
+        Next
     End Sub
 
+    ''' <summary>
+    ''' Shows per level what 計算処理 computes and saves, in the report's formats, red where a
+    ''' stress exceeds its allowable. The last level's beam values are those of the span down to
+    ''' the excavation bottom (row 11, length TATE(11)); row 10 is the top cantilever.
+    ''' </summary>
     Private Sub TextBoxWrite()
+        Dim N, J0 As Integer
+        J0 = D(40) - 1
+        For N = 0 To J0
+            TextBoxKEKKA(N, 0).Text = Format(KIRI(N, 0), "##0.000")
+            TextBoxKEKKA(N, 1).Text = Format(SIHO(N, 70), "###,##0.000")
+            TextBoxKEKKA(N, 2).Text = Format(SIHO(N, 7), "###,##0.000")
+            TextBoxKEKKA(N, 3).Text = Format(If(N = J0, TATE(11), TATE(N)), "###,##0.000")
+            TextBoxKEKKA(N, 7).Text = Format(SIHO(N, 61), "###,##0.000")
+            TextBoxKEKKA(N, 8).Text = Format(KIRI(N, 4), "###,##0.000")
+            TextBoxKEKKA(N, 9).Text = Format(SIHO(N, 62), "###,##0.00")
+            TextBoxKEKKA(N, 10).Text = Format(SIHO(N, 63), "###,##0.00")
+            If SIHO(N, 62) > SIHO(N, 63) Then TextBoxKEKKA(N, 9).ForeColor = Color.Red
+            If D(0) = 4 Then
+                TextBoxKEKKA(N, 11).Text = Format(SIHO(N, 65), "###,##0.000")
+                TextBoxKEKKA(N, 12).Text = Format(SIHO(N, 66), "###,##0.00")
+                TextBoxKEKKA(N, 13).Text = Format(SIHO(N, 67), "###,##0.00")
+                If SIHO(N, 66) > SIHO(N, 67) Then TextBoxKEKKA(N, 12).ForeColor = Color.Red
+            End If
+        Next
+        TextBoxKEKKA(10, 1).Text = Format(SIHO(10, 70), "###,##0.000")
+        TextBoxKEKKA(10, 2).Text = Format(SIHO(10, 7), "###,##0.000")
+        TextBoxKEKKA(10, 3).Text = Format(TATE(10), "###,##0.000")
+        For N = 0 To 10
+            If N <= J0 Or N = 10 Then
+                TextBoxKEKKA(N, 4).Text = Format(SIHO(N, 11), "###,##0.000")
+                TextBoxKEKKA(N, 5).Text = Format(SIHO(N, 12), "###,##0.00")
+                TextBoxKEKKA(N, 6).Text = Format(SIHO(N, 13), "###,##0.00")
+                If SIHO(N, 12) > SIHO(N, 13) Then TextBoxKEKKA(N, 5).ForeColor = Color.Red
+            End If
+        Next
     End Sub
 
 End Class
