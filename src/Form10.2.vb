@@ -288,10 +288,9 @@ Partial Public Class Form10
                 Next
                 J9 = SB(10) - 1
                 If J9 = 0 Then
-                    ' Here DOATU(J9,0) is added directly, and Q is not included.
-                    SIHO(11, 70) = DOATU(0, 0) + DT(0, 3) * DT(0, 2) * D(26)
+                    SIHO(11, 70) = DT(0, 3) * (DOATU(0, 0) + DT(0, 2) * D(26))
                 Else
-                    SIHO(11, 70) = DOATU(J9, 0) + DT(J9, 3) * DT(J9, 2) * (D(26) - HS(J9 - 1))
+                    SIHO(11, 70) = DT(J9, 3) * (DOATU(J9, 0) + DT(J9, 2) * (D(26) - HS(J9 - 1)))
                 End If
                 '
             End If

@@ -45,18 +45,18 @@ Partial Class Form10
         '
         'Label1001 - Label1003: the member over each group of columns
         '
-        Me.Label1001.Location = New System.Drawing.Point(312, 12)
-        Me.Label1001.Size = New System.Drawing.Size(370, 18)
+        Me.Label1001.Location = New System.Drawing.Point(312, 8)
+        Me.Label1001.Size = New System.Drawing.Size(370, 22)
         Me.Label1001.Text = "縦梁"
         Me.Label1001.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label1001.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1002.Location = New System.Drawing.Point(682, 12)
-        Me.Label1002.Size = New System.Drawing.Size(296, 18)
+        Me.Label1002.Location = New System.Drawing.Point(682, 8)
+        Me.Label1002.Size = New System.Drawing.Size(296, 22)
         Me.Label1002.Text = "切梁"
         Me.Label1002.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label1002.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label1003.Location = New System.Drawing.Point(978, 12)
-        Me.Label1003.Size = New System.Drawing.Size(222, 18)
+        Me.Label1003.Location = New System.Drawing.Point(978, 8)
+        Me.Label1003.Size = New System.Drawing.Size(222, 22)
         Me.Label1003.Text = "腹起し"
         Me.Label1003.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.Label1003.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -65,15 +65,15 @@ Partial Class Form10
         '
         For K = 0 To 13
             Me.LabelKEKKA(K) = New System.Windows.Forms.Label()
-            Me.LabelKEKKA(K).Location = New System.Drawing.Point(164 + K * 74, 32)
-            Me.LabelKEKKA(K).Size = New System.Drawing.Size(74, 34)
+            Me.LabelKEKKA(K).Location = New System.Drawing.Point(164 + K * 74, 30)
+            Me.LabelKEKKA(K).Size = New System.Drawing.Size(74, 42)
             Me.LabelKEKKA(K).Text = KOMOKU(K)
             Me.LabelKEKKA(K).TextAlign = System.Drawing.ContentAlignment.MiddleCenter
             Me.Controls.Add(Me.LabelKEKKA(K))
         Next
         For N = 0 To 10
             Me.LabelDAN(N) = New System.Windows.Forms.Label()
-            Me.LabelDAN(N).Location = New System.Drawing.Point(8, 70 + N * 24)
+            Me.LabelDAN(N).Location = New System.Drawing.Point(8, 74 + N * 24)
             Me.LabelDAN(N).Size = New System.Drawing.Size(156, 21)
             Me.LabelDAN(N).Text = If(N < 10, "第" & N + 1 & "断面", "片持ち部(地表～第1断面)")
             Me.Controls.Add(Me.LabelDAN(N))
@@ -81,7 +81,7 @@ Partial Class Form10
                 Me.TextBoxKEKKA(N, K) = New System.Windows.Forms.TextBox()
                 Me.TextBoxKEKKA(N, K).BackColor = System.Drawing.SystemColors.Control
                 Me.TextBoxKEKKA(N, K).BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-                Me.TextBoxKEKKA(N, K).Location = New System.Drawing.Point(164 + K * 74, 70 + N * 24)
+                Me.TextBoxKEKKA(N, K).Location = New System.Drawing.Point(164 + K * 74, 74 + N * 24)
                 Me.TextBoxKEKKA(N, K).Size = New System.Drawing.Size(72, 21)
                 Me.TextBoxKEKKA(N, K).TextAlign = System.Windows.Forms.HorizontalAlignment.Right
                 Me.TextBoxKEKKA(N, K).TabStop = False
@@ -91,7 +91,7 @@ Partial Class Form10
         '
         'Button1003
         '
-        Me.Button1003.Location = New System.Drawing.Point(880, 350)
+        Me.Button1003.Location = New System.Drawing.Point(880, 346)
         Me.Button1003.Name = "Button1003"
         Me.Button1003.Size = New System.Drawing.Size(100, 30)
         Me.Button1003.TabIndex = 0
@@ -99,7 +99,7 @@ Partial Class Form10
         '
         'Button1001
         '
-        Me.Button1001.Location = New System.Drawing.Point(990, 350)
+        Me.Button1001.Location = New System.Drawing.Point(990, 346)
         Me.Button1001.Name = "Button1001"
         Me.Button1001.Size = New System.Drawing.Size(100, 30)
         Me.Button1001.TabIndex = 1
@@ -107,7 +107,7 @@ Partial Class Form10
         '
         'Button1002
         '
-        Me.Button1002.Location = New System.Drawing.Point(1100, 350)
+        Me.Button1002.Location = New System.Drawing.Point(1100, 346)
         Me.Button1002.Name = "Button1002"
         Me.Button1002.Size = New System.Drawing.Size(100, 30)
         Me.Button1002.TabIndex = 2

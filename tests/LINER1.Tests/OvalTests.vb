@@ -101,6 +101,8 @@ Public Class OvalTests
             Assert.Empty(answers.Seen)
             ' Level 1 lies in layer 2: 0.4·(20·6 + 10) = 52. Level 0: 0.5·(18·2 + 10) = 23.
             Assert.Equal(52.0, SIHO(1, 70), 6)
+            ' Excavation bottom (10 m, layer 2, 82 kN/m² on its top): 0.4·(82 + 20·6) = 80.8.
+            Assert.Equal(80.8, SIHO(11, 70), 6)
             ' Frame of two beams, span L = 4, half-width 1.5: w·L/2 + 4·10.558·M27/(π·1.5)², with
             ' M27 = (w·L²/12)/(2/L + 10.558/(π·1.5)); w = 23 gives 67.281.
             Assert.Equal("23.000", f.TextBoxKEKKA(0, 1).Text)
@@ -120,6 +122,26 @@ Public Class OvalTests
         Using f As New Form10()
             f.Show()
             Assert.Equal("323.026", f.TextBoxKEKKA(0, 7).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form10TakesTheOverburdenDownTo15mUnderThe15mRule()
+        Fresh.Start()
+        ' 15 m rule, excavation 19 m: 11 m of the second layer lie above 15 m.
+        Put(Project) : Put({5, 1, 29, 19, 126, 11})
+        NEW6 = 999
+        Using menus = ClosingMainMenus(), answers As New Dialogs(), f6 As New Form6()
+            f6.Show()
+            Enter(f6, "18")
+            f6.Button601.PerformClick()
+        End Using
+        Using answers As New Dialogs(), f As New Form10()
+            f.Show()
+            f.Button1003.PerformClick()
+            ' 4·18 + 11·20 = 292, and 0.4·(292 + 10) = 120.8 for the level at 18 m.
+            Assert.Equal(292.0, KIRI(1, 6), 6)
+            Assert.Equal(120.8, SIHO(1, 70), 6)
         End Using
     End Sub
 
