@@ -11,8 +11,6 @@ Friend NotInheritable Class Dialogs
     Private ReadOnly Answers As New Queue(Of Func(Of String))
     Private WithEvents Ticker As New Timer With {.Interval = 40}
     Public ReadOnly Seen As New List(Of String)
-    ''' <summary>Forms of these types are closed as soon as they show (e.g. the main menu a screen opens when left).</summary>
-    Public ReadOnly Closes As New List(Of Type)
 
     Public Sub New(ParamArray answers() As Object)
         For Each given As Object In answers
@@ -23,11 +21,6 @@ Friend NotInheritable Class Dialogs
     End Sub
 
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-        Dim shown = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso Closes.Contains(f.GetType()))
-        If shown IsNot Nothing Then
-            shown.Close()
-            Return
-        End If
         For Each f As Form In Application.OpenForms
             ' Mono's MsgBox is a MessageBoxForm, its file dialogs a DialogForm, and its InputBox a
             ' plain Form with a Label and a TextBox.

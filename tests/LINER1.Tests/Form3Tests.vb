@@ -1,30 +1,9 @@
-''' <summary>
-''' Reads and writes single records of the working file (record n holds one Double).
-''' </summary>
-Friend Module WorkRecords
-    Public Function [Get](n As Integer) As Double
-        Dim v As Double
-        filenum = FreeFile()
-        FileOpen(filenum, savefile, OpenMode.Random)
-        FileGet(filenum, v, n)
-        FileClose(filenum)
-        Return v
-    End Function
-
-    Public Sub Put(n As Integer, v As Double)
-        filenum = FreeFile()
-        FileOpen(filenum, savefile, OpenMode.Random)
-        FilePut(filenum, v, n)
-        FileClose(filenum)
-    End Sub
-End Module
-
 Public Class Form3Tests
 
     Private Shared Sub NewCircleFile()
         Fresh.Start()
         savefile = Application.StartupPath & "\LINER1DAT.LIR"
-        WorkRecords.Put(3, 1)
+        Fresh.Store(3, 1)
         NEWF = 999999 : NEW3 = 999
     End Sub
 
@@ -32,16 +11,15 @@ Public Class Form3Tests
     Public Sub OkSavesACircleToItsRecordsAndReopeningShowsThem()
         NewCircleFile()
         Using answers As New Dialogs(), form As New Form3()
-            answers.Closes.Add(GetType(Form1))
             form.Show()
             Assert.False(form.TextBox302.Enabled)
             form.TextBox301.Text = "3.5" : form.TextBox303.Text = "12" : form.TextBox304.Text = "100" : form.TextBox305.Text = "100.5"
             form.TextBox306.Text = "140" : form.TextBox307.Text = "160" : form.TextBox313.Text = "1.5" : form.RadioButton2.Checked = True
             form.Button301.PerformClick()
-            Assert.Empty(answers.Seen)
+            Assert.Equal({"(Form1)"}, answers.Seen)
             Assert.False(form.Visible)
         End Using
-        Assert.Equal({3.5, 12, 100, 100.5, 0, 1.5, 1, 140, 160, 11.5}, {6, 7, 10, 11, 14, 17, 24, 25, 26, 29}.Select(AddressOf WorkRecords.Get))
+        Assert.Equal({3.5, 12, 100, 100.5, 0, 1.5, 1, 140, 160, 11.5}, {6, 7, 10, 11, 14, 17, 24, 25, 26, 29}.Select(Function(n) Fresh.Stored(n)))
         Assert.Equal(9999, NEW3)
         Using again As New Form3()
             again.Show()
@@ -60,7 +38,7 @@ Public Class Form3Tests
             Assert.Equal({"径は数値を入力してください"}, answers.Seen)
             Assert.True(form.Visible)
         End Using
-        Assert.Equal({0.0, 0}, {6, 7}.Select(AddressOf WorkRecords.Get))
+        Assert.Equal({0.0, 0}, {6, 7}.Select(Function(n) Fresh.Stored(n)))
     End Sub
 
 End Class

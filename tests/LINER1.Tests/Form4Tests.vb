@@ -9,9 +9,8 @@ Public Class Form4Tests
     <Fact>
     Public Sub OkSavesThreeLayersWithTheirDepthsAndCoefficients()
         NewFile()
-        WorkRecords.Put(4, 2) : WorkRecords.Put(5, 1) : WorkRecords.Put(29, 20) : WorkRecords.Put(140, 7)
+        Fresh.Store(4, 2) : Fresh.Store(5, 1) : Fresh.Store(29, 20) : Fresh.Store(140, 7)
         Using answers As New Dialogs(), form As New Form4()
-            answers.Closes.Add(GetType(Form1))
             form.Show()
             form.TextBox401.Text = "3" : form.TextBox402.Text = "10" : form.TextBox403.Text = "5"
             Dim rows = {({"10", "18", "30", "0"}, 0), ({"8", "17", "0", "20"}, 1), ({"5", "20", "35", "10"}, 3)}
@@ -25,12 +24,12 @@ Public Class Form4Tests
             Next
             Assert.False(form.TextBox414.Enabled)
             form.Button401.PerformClick()
-            Assert.Empty(answers.Seen)
+            Assert.Equal({"(Form1)"}, answers.Seen)
         End Using
         ' Layers, loads, layer bottoms 10/18/23 m, 15 m in layer 2, overburden parts above 15 m, cleared 4th row; KA of layer 1 and 2c·tan(45°) of layer 2.
-        Assert.Equal({3.0, 10, 5, 10, 1, 3, 10, 18, 23, 0, 2, 10, 5, 0, 0}, {12, 8, 9, 110, 121, 131, 220, 221, 222, 223, 230, 116, 126, 136, 140}.Select(AddressOf WorkRecords.Get))
-        Assert.Equal(1 / 3, WorkRecords.Get(113), 6)
-        Assert.Equal(40, WorkRecords.Get(129), 6)
+        Assert.Equal({3.0, 10, 5, 10, 1, 3, 10, 18, 23, 0, 2, 10, 5, 0, 0}, {12, 8, 9, 110, 121, 131, 220, 221, 222, 223, 230, 116, 126, 136, 140}.Select(Function(n) Fresh.Stored(n)))
+        Assert.Equal(1 / 3, Fresh.Stored(113), 6)
+        Assert.Equal(40, Fresh.Stored(129), 6)
         Assert.Equal(9999, NEW4)
     End Sub
 
@@ -44,7 +43,7 @@ Public Class Form4Tests
             form.Button401.PerformClick()
             Assert.Equal({"第1層の層厚は数値を入力してください"}, answers.Seen)
         End Using
-        Assert.Equal({0.0, 0, 0}, {12, 110, 220}.Select(AddressOf WorkRecords.Get))
+        Assert.Equal({0.0, 0, 0}, {12, 110, 220}.Select(Function(n) Fresh.Stored(n)))
     End Sub
 
 End Class

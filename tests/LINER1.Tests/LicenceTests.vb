@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class LicenceTests
 
     Private Const Trial As String = "Software\Contoso\LINER1"

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Oval shaft supports: Form6 (小判形断面支保材の設定) and Form10 (小判形断面支保材構造計算結果).
 ''' </summary>
@@ -21,23 +19,8 @@ Public Class OvalTests
             FilePut(n, values(k + 1), CInt(values(k)))
         Next
         FileClose(n)
+        NEWF = 99999
     End Sub
-
-    Private Shared Function Record(number As Integer) As Double
-        Dim value As Double, n = FreeFile()
-        FileOpen(n, savefile, OpenMode.Random)
-        FileGet(n, value, number)
-        FileClose(n)
-        Return value
-    End Function
-
-    ''' <summary>Closes each main menu that a screen's OK or back path opens modally.</summary>
-    Private Shared Function ClosingMainMenus() As Timer
-        Dim t As New Timer With {.Interval = 40}
-        AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of Form1)().ToList().ForEach(Sub(f) f.Close())
-        t.Start()
-        Return t
-    End Function
 
     ''' <summary>Types two levels into a shown Form6 (depths 2 and the given second depth).</summary>
     Private Shared Sub Enter(f As Form6, secondDepth As String)
@@ -55,18 +38,18 @@ Public Class OvalTests
         Fresh.Start()
         Put(Project)
         NEW6 = 999
-        Using menus = ClosingMainMenus(), answers As New Dialogs(), f As New Form6()
+        Using answers As New Dialogs(), f As New Form6()
             f.Show()
             Enter(f, "6")
             f.Button601.PerformClick()
-            Assert.Empty(answers.Seen)
+            Assert.Equal({"(Form1)"}, answers.Seen)
             Assert.False(f.Visible)
         End Using
         Assert.Equal(9999, NEW6)
         ' D(40), D(12), D(29), D(13), D(41), D(42), D(45) = D(28) = (7 - 3)/(2 - 1)
-        Assert.Equal({2.0, 2, 2, 4, 4, 50, 4, 4}, {43, 15, 32, 16, 44, 45, 48, 31}.Select(AddressOf Record))
+        Assert.Equal({2.0, 2, 2, 4, 4, 50, 4, 4}, {43, 15, 32, 16, 44, 45, 48, 31}.Select(Function(n) Fresh.Stored(n)))
         ' KIRI(1, 0..5): depth, strut, no wale (shape 3), l, l/r = 3000/37.5, pressure depth; row 3 zeroed
-        Assert.Equal({6.0, 2, 0, 3000, 80, 6, 0}, {1800, 1801, 1802, 1803, 1804, 1805, 1820}.Select(AddressOf Record))
+        Assert.Equal({6.0, 2, 0, 3000, 80, 6, 0}, {1800, 1801, 1802, 1803, 1804, 1805, 1820}.Select(Function(n) Fresh.Stored(n)))
     End Sub
 
     <Fact>
@@ -82,7 +65,7 @@ Public Class OvalTests
             Assert.True(f.Visible)
         End Using
         Assert.Equal(999, NEW6)
-        Assert.Equal(0.0, Record(43))
+        Assert.Equal(0.0, Fresh.Stored(43))
     End Sub
 
     <Fact>
@@ -90,7 +73,7 @@ Public Class OvalTests
         Fresh.Start()
         Put(Project)
         NEW6 = 999
-        Using menus = ClosingMainMenus(), answers As New Dialogs(), f6 As New Form6()
+        Using answers As New Dialogs(), f6 As New Form6()
             f6.Show()
             Enter(f6, "6")
             f6.Button601.PerformClick()
@@ -131,7 +114,7 @@ Public Class OvalTests
         ' 15 m rule, excavation 19 m: 11 m of the second layer lie above 15 m.
         Put(Project) : Put({5, 1, 29, 19, 126, 11})
         NEW6 = 999
-        Using menus = ClosingMainMenus(), answers As New Dialogs(), f6 As New Form6()
+        Using answers As New Dialogs(), f6 As New Form6()
             f6.Show()
             Enter(f6, "18")
             f6.Button601.PerformClick()

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' Form5 (ライナープレート構造設計値の設定) and Form9 (構造計算) through their own handlers, on a working
 ''' file holding what 新規作成, Form2, Form3 and Form4 leave in it.
@@ -30,39 +27,12 @@ Public Class SectionCalcTests
         FileClose(n)
     End Sub
 
-    ''' <summary>Reads one Double record of the working file.</summary>
-    Private Shared Function Saved(record As Integer) As Double
-        Dim value As Double, n = FreeFile()
-        FileOpen(n, savefile, OpenMode.Random)
-        FileGet(n, value, record)
-        FileClose(n)
-        Return value
-    End Function
-
-    ''' <summary>
-    ''' Closes the main menu that OK and キャンセル open modally, and counts how often it was shown.
-    ''' </summary>
-    Private NotInheritable Class Menus
-        Implements IDisposable
-        Private WithEvents Ticker As New Timer With {.Interval = 40, .Enabled = True}
-        Public Shown As Integer
-        Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-            For Each menu In Application.OpenForms.OfType(Of Form1)().Where(Function(f) f.Visible).ToList()
-                Shown += 1
-                menu.Close()
-            Next
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Ticker.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>
     ''' Enters the sections on Form5 as a user does (two: 5 m without a ring, 8 m with H-250 every
     ''' 1.5 m; else 1 m, 2 m, ... without rings; liner plate t=4.0) and answers OK's question with Yes.
     ''' </summary>
     Private Shared Sub Form5Ok(sections As Integer)
-        Using answers As New Dialogs("Yes"), menus As New Menus(), f As New Form5()
+        Using answers As New Dialogs("Yes"), f As New Form5()
             f.Show()
             f.TextBox501.Text = sections.ToString()
             For k = 1 To sections
@@ -78,7 +48,7 @@ Public Class SectionCalcTests
             f.Button501.PerformClick()
             Assert.Contains("入力終了ＯＫ", answers.Seen)
             Assert.False(f.Visible)
-            Assert.Equal(1, menus.Shown)
+            Assert.Contains("(Form1)", answers.Seen)
         End Using
     End Sub
 
@@ -86,14 +56,14 @@ Public Class SectionCalcTests
     Public Sub OkSavesTheSectionsWithTheirPropertiesAndLoadShowsThemAgain()
         Inputs(1)
         Form5Ok(2)
-        Assert.Equal(2.0, Saved(13))                                ' D(10)
-        Assert.Equal({5.0, 2.0, 0.0}, {Saved(240), Saved(241), Saved(242)})
-        Assert.Equal({8.0, 2.0, 1.0, 5.0, 1.5, 250.0}, {Saved(260), Saved(261), Saved(262), Saved(263), Saved(264), Saved(269)})
+        Assert.Equal(2.0, Fresh.Stored(13))                                ' D(10)
+        Assert.Equal({5.0, 2.0, 0.0}, {Fresh.Stored(240), Fresh.Stored(241), Fresh.Stored(242)})
+        Assert.Equal({8.0, 2.0, 1.0, 5.0, 1.5, 250.0}, {Fresh.Stored(260), Fresh.Stored(261), Fresh.Stored(262), Fresh.Stored(263), Fresh.Stored(264), Fresh.Stored(269)})
         ' Without a ring: the plate alone (L row 2); with H-250 (SX row 5) every 1.5 m: A = 5886 + 9143/1.5.
-        Assert.Equal({5886.0, 2104000.0, 67500.0, 1.0}, {Saved(879), Saved(880), Saved(881), Saved(882)})
-        Assert.Equal(5886 + 9143 / 1.5, Saved(899), 6)
-        Assert.Equal(2104000 + 107000000 / 1.5, Saved(900), 3)
-        Assert.Equal(5886 / (5886 + 9143 / 1.5), Saved(902), 9)
+        Assert.Equal({5886.0, 2104000.0, 67500.0, 1.0}, {Fresh.Stored(879), Fresh.Stored(880), Fresh.Stored(881), Fresh.Stored(882)})
+        Assert.Equal(5886 + 9143 / 1.5, Fresh.Stored(899), 6)
+        Assert.Equal(2104000 + 107000000 / 1.5, Fresh.Stored(900), 3)
+        Assert.Equal(5886 / (5886 + 9143 / 1.5), Fresh.Stored(902), 9)
         Using f As New Form5()
             f.Show()
             Assert.Equal({"2", "8.000", "1.500"}, {f.TextBox501.Text, f.TextBox3.Text, f.TextBox4.Text})
@@ -123,14 +93,14 @@ Public Class SectionCalcTests
     <Fact>
     Public Sub CancelLeavesForAVisibleMainMenuWithoutSaving()
         Inputs(1)
-        Using menus As New Menus(), f As New Form5()
+        Using answers As New Dialogs(), f As New Form5()
             f.Show()
             f.TextBox501.Text = "3"
             f.Button502.PerformClick()
             Assert.False(f.Visible)
-            Assert.Equal(1, menus.Shown)
+            Assert.Contains("(Form1)", answers.Seen)
         End Using
-        Assert.Equal(0.0, Saved(13))
+        Assert.Equal(0.0, Fresh.Stored(13))
     End Sub
 
     <Fact>
@@ -150,8 +120,8 @@ Public Class SectionCalcTests
             Assert.Equal(31.9804, SL(0, 7), 4)
             Assert.Equal({"50.000", "75.0", "1.3", "32.0"}, {f.TextBox2.Text, f.TextBox4.Text, f.TextBox5.Text, f.TextBox6.Text})
             Assert.Equal(Drawing.Color.Black, f.TextBox6.ForeColor)
-            Assert.Equal(50.0, Saved(440), 9)
-            Assert.Equal(MN(0, 1), Saved(1081))
+            Assert.Equal(50.0, Fresh.Stored(440), 9)
+            Assert.Equal(MN(0, 1), Fresh.Stored(1081))
         End Using
     End Sub
 
@@ -163,7 +133,7 @@ Public Class SectionCalcTests
             f.Show()
             f.Button903.PerformClick()
             Assert.Equal(0.5 * (18 * 10 + 10) * 1.5, MN(9, 37), 9)  ' N = p a/2 at 10 m
-            Assert.Equal(MN(9, 25), Saved(1080 + 50 * 9 + 25))
+            Assert.Equal(MN(9, 25), Fresh.Stored(1080 + 50 * 9 + 25))
         End Using
     End Sub
 
