@@ -121,6 +121,7 @@ Public Class Form1
         Me.Visible = False
         Dim form2 As New Form2()
         form2.ShowDialog()
+        ShowAgain(form2)
     End Sub
 
     Private Sub Button102_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button102.Click
@@ -148,6 +149,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form3 As New Form3()
         Form3.ShowDialog()
+        ShowAgain(Form3)
 
     End Sub
 
@@ -175,6 +177,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form4 As New Form4()
         Form4.ShowDialog()
+        ShowAgain(Form4)
     End Sub
 
     Private Sub Button104_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button104.Click
@@ -212,6 +215,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form5 As New Form5()
         Form5.ShowDialog()
+        ShowAgain(Form5)
 
     End Sub
 
@@ -256,6 +260,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form6 As New Form6()
         Form6.ShowDialog()
+        ShowAgain(Form6)
 
     End Sub
 
@@ -291,6 +296,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form9 As New Form9()
         Form9.ShowDialog()
+        ShowAgain(Form9)
 
     End Sub
 
@@ -335,6 +341,7 @@ Public Class Form1
         Me.Visible = False
         Dim Form10 As New Form10()
         Form10.ShowDialog()
+        ShowAgain(Form10)
 
 
     End Sub
@@ -795,6 +802,7 @@ Last:
         DialogResult = DialogResult.OK
         Dim Prnt As New GOPRI()
         Prnt.ShowDialog()
+        ShowAgain(Prnt)
 
     End Sub
 
@@ -823,6 +831,17 @@ Last:
 
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
 
+    End Sub
+
+    ''' <summary>
+    ''' A screen left without its OK or back path (closed from its title bar) returns to this
+    ''' menu instead of closing it too.
+    ''' </summary>
+    Private Sub ShowAgain(ByVal screen As Form)
+        If screen.DialogResult <> DialogResult.OK Then
+            DialogResult = DialogResult.None
+            Me.Visible = True
+        End If
     End Sub
 
     Private Sub CurDrv()
@@ -1155,6 +1174,7 @@ Last:
         Me.Visible = False
         Dim Form16 As New Form16()
         Form16.ShowDialog()
+        ShowAgain(Form16)
         MFO9 = True
 
     End Sub
@@ -1165,6 +1185,7 @@ Last:
         Me.Visible = False
         Dim Form17 As New Form17()
         Form17.ShowDialog()
+        ShowAgain(Form17)
         MFO8 = True
 
     End Sub

@@ -90,4 +90,18 @@ Public Class FileTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AScreenClosedFromItsTitleBarLeavesTheMenuVisible()
+        Fresh.Start()
+        NEWF = 99999
+        Using closer As New Timer With {.Interval = 40}, menu As New Form1()
+            AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of Form2)().ToList().ForEach(Sub(f) f.Close())
+            closer.Start()
+            menu.Show()
+            menu.Button101.PerformClick()
+            Assert.True(menu.Visible)
+            Assert.Equal(DialogResult.None, menu.DialogResult)
+        End Using
+    End Sub
+
 End Class
