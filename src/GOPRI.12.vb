@@ -7,6 +7,9 @@ Partial Public Class GOPRI
     ''' Print call starts its own print job, so jobs go out in page order.
     ''' </summary>
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ' Mono's preview leaves its own controller on the document it previewed: give it back the
+        ' standard one so that it prints.
+        PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
         Try
             ' Only this first Print is inside the Try. If it fails, the user gets the
             ' printer-not-ready message and nothing else prints. The later Print calls are not
@@ -165,9 +168,9 @@ Partial Public Class GOPRI
                 PrintDocument3.Print()
 
 
-                ' Exactly two sections print here, whatever D(10) holds. Each uses the 6-page
-                ' layout, so pages run 4 to 9 and then 10 to 15.
-                For SECNO = 1 To 2
+                ' Every section uses the 6-page layout, so pages run 4 to 9, then 10 to 15, and so
+                ' on.
+                For SECNO = 1 To D(10)
                     BPNON = 4 + (SECNO - 1) * 6
                     PrintDocument4.Print()
                     BPNON = 5 + (SECNO - 1) * 6
@@ -295,9 +298,9 @@ Partial Public Class GOPRI
                 PrintDocument3.Print()
 
 
-                ' Exactly two sections print here, whatever D(10) holds. Each uses the 11-page
-                ' layout, which leaves out PrintDocument7 and PrintDocument21.
-                For SECNO = 1 To 2
+                ' Every section uses the 11-page layout, which leaves out PrintDocument7 and
+                ' PrintDocument21.
+                For SECNO = 1 To D(10)
                     BPNON = 4 + (SECNO - 1) * 11
                     PrintDocument4.Print()
                     BPNON = 5 + (SECNO - 1) * 11
@@ -446,8 +449,9 @@ Partial Public Class GOPRI
 
     Private Sub VIEW1(VI1 As System.Drawing.Graphics)
         Dim g As Drawing.Graphics = VI1
-        ' Loading from the file keeps the file open until the Bitmap is disposed below.
-        Dim bi As New System.Drawing.Bitmap(GRAPPATH)
+        ' Loading from the file keeps the file open until the Bitmap is disposed below. GDI+ under
+        ' Mono takes no backslash as a folder separator, so the path gets the system's one.
+        Dim bi As New System.Drawing.Bitmap(Replace(GRAPPATH, "\", IO.Path.DirectorySeparatorChar))
 
         ' ScaleTransform multiplies onto the current transform. Without this reset, the scale
         ' would compound with any transform already on the Graphics.

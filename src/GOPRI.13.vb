@@ -434,9 +434,9 @@ Partial Public Class GOPRI
             Select Case D(12)
 
                 Case 2
-                    GRAPPATHL = GRAP(3, 0)
+                    GRAPPATH = GRAP(3, 0)
                 Case 3
-                    GRAPPATHL = GRAP(3, 1)
+                    GRAPPATH = GRAP(3, 1)
 
                 Case 4
                     ' For layouts 4 to 6, D(29) = 2 selects the even column and every other value

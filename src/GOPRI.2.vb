@@ -147,7 +147,7 @@ Partial Public Class GOPRI
             Next
             J = J + 3
         Next
-        FileGet(filenum, ComName, 835)
+        FileGet(filenum, ComName, 2)
         LINE1 = Len(ComName)
         TextBoxC.Text = ComName
         FileGet(filenum, Login, 836)
@@ -560,9 +560,9 @@ Partial Public Class GOPRI
         ElseIf D(0) = 2 Then
             BPNOM = 3 + F9A * 6 + (D(10) - F9A) * 14
         ElseIf D(0) = 3 Then
-            BPNOM = 3 + F9A * 0 + (D(10) - F9A) * 13
+            BPNOM = 3 + F9A * 11 + (D(10) - F9A) * 13
         ElseIf D(0) = 4 Then
-            BPNOM = 3 + F9A * 0 + (D(10) - F9A) * 12
+            BPNOM = 3 + F9A * 0 + (D(10) - F9A) * 13
 
         End If
 
@@ -696,7 +696,7 @@ Partial Public Class GOPRI
                         BPNON = BPNON + 1
                         ListBox1.Items.Add(BPNON & ": 3.作用応力の算定")
                         BPNON = BPNON + 1
-                        ListBox1.Items.Add(BPNON & "4.応力度の算定: (1)短辺側　1)ライナープレートの応力度")
+                        ListBox1.Items.Add(BPNON & ": 4.応力度の算定　(1)短辺側　1)ライナープレートの応力度")
                         BPNON = BPNON + 1
                         ListBox1.Items.Add(BPNON & ": (2)長辺側　1)ライナープレートの応力度")
                         BPNON = BPNON + 1
@@ -713,7 +713,7 @@ Partial Public Class GOPRI
                         BPNON = BPNON + 1
                         ListBox1.Items.Add(BPNON & ": 3.作用応力の算定")
                         BPNON = BPNON + 1
-                        ListBox1.Items.Add(BPNON & "4.応力度の算定: (1)短辺側　1)ライナープレートの応力度")
+                        ListBox1.Items.Add(BPNON & ": 4.応力度の算定　(1)短辺側　1)ライナープレートの応力度")
                         BPNON = BPNON + 1
                         ListBox1.Items.Add(BPNON & ": (2)長辺側　1)ライナープレートの応力度")
                         BPNON = BPNON + 1

@@ -619,6 +619,10 @@ Partial Class GOPRI
         Me.DateTimePickerA.TabIndex = 62
         Me.DateTimePickerA.Value = New Date(2003, 5, 14, 0, 0, 0, 0)
         '
+        'Timer1
+        '
+        Me.Timer1.Enabled = True
+        '
         'TextBox1
         '
         Me.TextBox1.BackColor = System.Drawing.SystemColors.ActiveBorder

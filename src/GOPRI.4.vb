@@ -11,9 +11,9 @@ Partial Public Class GOPRI
         FileOpen(filenum, savefile, OpenMode.Random, OpenAccess.Default, OpenShare.Default,
            -1)
         ComName = TextBoxC.Text
-        ' Only record 800 of savefile is written, so the other records in that file keep their
-        ' contents.
-        FilePut(filenum, ComName, 800)
+        ' Only record 2 (ComName, as Form5, Form9 and Form10 read it) of savefile is written, so the
+        ' other records in that file keep their contents.
+        FilePut(filenum, ComName, 2)
         FileClose(filenum)
         ' D(0) picks the calculation type. Any value other than 1 to 4 saves the company name and
         ' does nothing else. D(10) is the section count used as the loop bound.

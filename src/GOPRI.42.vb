@@ -66,10 +66,9 @@ Partial Public Class GOPRI
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Dim str As Object
         str = ListBox1.SelectedItem
-        ' Only the first two characters of the selected item are read, so an item such as "12
-        ' point" gives 12. Setting Value outside the control's Minimum and Maximum throws
-        ' ArgumentOutOfRangeException.
-        NumericUpDown1.Value = Val(Microsoft.VisualBasic.Left(str, 2))
+        ' The page number is read up to the ":" of the item. Setting Value outside the control's
+        ' Minimum and Maximum throws ArgumentOutOfRangeException.
+        NumericUpDown1.Value = Val(str)
         PageSet()
     End Sub
 

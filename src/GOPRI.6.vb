@@ -3,7 +3,8 @@ Partial Public Class GOPRI
 
     ''' <summary>
     ''' Picks the document for selection I95 in the 13-step layout. Selections 3 to 15 also set
-    ''' SECNO from I6 by rounding (I6 + 12 - I95) / 13 to the nearest whole number.
+    ''' SECNO from I6 by rounding (I6 + 12 - I95 + 2 * F9A) / 13 to the nearest whole number: the
+    ''' F9A 11-page sections before it are 2 pages shorter each.
     ''' </summary>
     Private Sub KOBAN1()
 
@@ -54,9 +55,9 @@ Partial Public Class GOPRI
                 Try
                     ' "/" divides as floating point, and CInt rounds to the nearest whole number
                     ' instead of cutting off the fraction. The divisor is odd, so the quotient is
-                    ' never exactly half-way. Example: I6 = 4 gives 13/13 = 1, I6 = 10 gives 19/13
-                    ' ≈ 1.46 so 1, I6 = 11 gives 20/13 ≈ 1.54 so 2.
-                    SECNO = CInt((I6 + 9) / 13)
+                    ' never exactly half-way. Example with F9A = 0: I6 = 4 gives 13/13 = 1, I6 =
+                    ' 10 gives 19/13 ≈ 1.46 so 1, I6 = 11 gives 20/13 ≈ 1.54 so 2.
+                    SECNO = CInt((I6 + 9 + 2 * F9A) / 13)
                     ' SECNO and BPNON are both set before the document is attached and the preview
                     ' rebuilt. Any value read while the pages are laid out is therefore the new
                     ' one.
@@ -75,7 +76,7 @@ Partial Public Class GOPRI
                     ' The added offset drops by one for each step up in the selection, so that I6
                     ' moves by one relative to the section boundaries. Example: I6 = 5 gives 13/13
                     ' = 1.
-                    SECNO = CInt((I6 + 8) / 13)
+                    SECNO = CInt((I6 + 8 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument5
                     Show()
@@ -88,7 +89,7 @@ Partial Public Class GOPRI
 
             Case 5
                 Try
-                    SECNO = CInt((I6 + 7) / 13)
+                    SECNO = CInt((I6 + 7 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument6
                     Show()
@@ -101,7 +102,7 @@ Partial Public Class GOPRI
 
             Case 6
                 Try
-                    SECNO = CInt((I6 + 6) / 13)
+                    SECNO = CInt((I6 + 6 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument7
                     Show()
@@ -114,7 +115,7 @@ Partial Public Class GOPRI
 
             Case 7
                 Try
-                    SECNO = CInt((I6 + 5) / 13)
+                    SECNO = CInt((I6 + 5 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument8
                     Show()
@@ -127,7 +128,7 @@ Partial Public Class GOPRI
 
             Case 8
                 Try
-                    SECNO = CInt((I6 + 4) / 13)
+                    SECNO = CInt((I6 + 4 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument16
                     Show()
@@ -140,7 +141,7 @@ Partial Public Class GOPRI
 
             Case 9
                 Try
-                    SECNO = CInt((I6 + 3) / 13)
+                    SECNO = CInt((I6 + 3 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument17
                     Show()
@@ -153,7 +154,7 @@ Partial Public Class GOPRI
 
             Case 10
                 Try
-                    SECNO = CInt((I6 + 2) / 13)
+                    SECNO = CInt((I6 + 2 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument19
                     Show()
@@ -166,7 +167,7 @@ Partial Public Class GOPRI
 
             Case 11
                 Try
-                    SECNO = CInt((I6 + 1) / 13)
+                    SECNO = CInt((I6 + 1 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument20
                     Show()
@@ -181,7 +182,7 @@ Partial Public Class GOPRI
                 Try
                     ' At this selection the offset is zero, so SECNO is I6 / 13 rounded. Example:
                     ' I6 = 13 gives 1, I6 = 19 gives 19/13 ≈ 1.46 so 1.
-                    SECNO = CInt((I6 - 0) / 13)
+                    SECNO = CInt((I6 - 0 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument21
                     Show()
@@ -196,7 +197,7 @@ Partial Public Class GOPRI
                 Try
                     ' From here on the offset is subtracted. A small I6 can therefore round to 0.
                     ' Example: I6 = 2 gives 1/13 ≈ 0.08 so 0.
-                    SECNO = CInt((I6 - 1) / 13)
+                    SECNO = CInt((I6 - 1 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument22
                     Show()
@@ -209,7 +210,7 @@ Partial Public Class GOPRI
 
             Case 14
                 Try
-                    SECNO = CInt((I6 - 2) / 13)
+                    SECNO = CInt((I6 - 2 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument30
                     Show()
@@ -222,7 +223,7 @@ Partial Public Class GOPRI
 
             Case 15
                 Try
-                    SECNO = CInt((I6 - 3) / 13)
+                    SECNO = CInt((I6 - 3 + 2 * F9A) / 13)
                     BPNON = I6
                     PrintPreviewControl1.Document = PrintDocument32
                     Show()

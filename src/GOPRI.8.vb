@@ -9,6 +9,9 @@ Partial Public Class GOPRI
     ''' page of every section gives 3.
     ''' </summary>
     Private Sub PageSet()
+        ' Mono's preview leaves its own controller on the document it previewed: give it back the
+        ' standard one so that it prints.
+        PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
         ' I6 is the page number as shown in the control and is one-based.
         I6 = NumericUpDown1.Value
         ' I8 is zero-based, so the first page is 0. A control value of 0 or less makes I8
@@ -1351,7 +1354,7 @@ Partial Public Class GOPRI
                     PrintPreviewControl1.Columns = 1
                     Exit Sub
                 ' For I8 = 3, SECNO = (4 + 9) / 13 = 1.
-                Case 3, 17, 30, 43, 56, 69, 82, 95, 108, 121
+                Case 3, 16, 29, 42, 55, 68, 81, 94, 107, 120
                     Try
                         SECNO = (I6 + 9) / 13
                         BPNON = I6
@@ -1365,9 +1368,9 @@ Partial Public Class GOPRI
                     PrintPreviewControl1.Columns = 1
                     Exit Sub
 
-                Case 4
+                Case 4, 17, 30, 43, 56, 69, 82, 95, 108, 121
                     Try
-                        ' This slot appears only once. I8 = 4 gives SECNO = (5 + 8) / 13 = 1.
+                        ' I8 = 4 gives SECNO = (5 + 8) / 13 = 1.
                         SECNO = (I6 + 8) / 13
                         BPNON = I6
                         PrintPreviewControl1.Document = PrintDocument5

@@ -4,8 +4,9 @@ Partial Public Class GOPRI
 
     ''' <summary>
     ''' Picks the layout for the EN1 family by I95. Cases 3 to 7 share one rule: SECNO = (I6 + 4 -
-    ''' I95) / 5, so each step up in I95 lowers the offset by one inside a block of five. An I95
-    ''' outside 0 to 7 matches no case and leaves the preview unchanged.
+    ''' I95 + F9A) / 5, so each step up in I95 lowers the offset by one inside a block of five, and
+    ''' each of the F9A 4-page sections before it adds one. An I95 outside 0 to 7 matches no case
+    ''' and leaves the preview unchanged.
     ''' </summary>
     Private Sub EN1()
         Select Case I95
@@ -60,7 +61,7 @@ Partial Public Class GOPRI
                     ' "/" is floating-point division in Visual Basic, not integer "\". With I6 =
                     ' 9, (9 + 1) / 5 gives 2, but with I6 = 7 it gives 1.6 before any conversion
                     ' to SECNO's type.
-                    SECNO = (I6 + 1) / 5
+                    SECNO = (I6 + 1 + F9A) / 5
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument4
                     Me.Show()
@@ -74,7 +75,7 @@ Partial Public Class GOPRI
             Case 4
                 Try
                     ' With I95 = 4 the offset is zero, so I6 = 10 gives 10 / 5 = 2.
-                    SECNO = (I6 + 0) / 5
+                    SECNO = (I6 + 0 + F9A) / 5
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument5
                     Me.Show()
@@ -87,7 +88,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 5
                 Try
-                    SECNO = (I6 - 1) / 5
+                    SECNO = (I6 - 1 + F9A) / 5
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument6
                     Me.Show()
@@ -100,7 +101,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 6
                 Try
-                    SECNO = (I6 - 2) / 5
+                    SECNO = (I6 - 2 + F9A) / 5
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument7
                     Me.Show()
@@ -113,7 +114,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 7
                 Try
-                    SECNO = (I6 - 3) / 5
+                    SECNO = (I6 - 3 + F9A) / 5
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument8
                     Me.Show()
@@ -231,8 +232,9 @@ Partial Public Class GOPRI
     End Sub
     ''' <summary>
     ''' Picks the layout for the KUKEI1 family, which uses blocks of fourteen. For I95 3 to 16,
-    ''' SECNO = (I6 + 13 - I95) / 14. With I95 = 3 and I6 = 18 this gives (18 + 10) / 14 = 2. With
-    ''' I95 = 16 and I6 = 31 it gives (31 - 3) / 14 = 2. An I95 outside 0 to 16 matches no case and
+    ''' SECNO = (I6 + 13 - I95 + 8 * F9A) / 14, as each of the F9A 6-page sections before it is 8
+    ''' pages shorter. With F9A = 0, I95 = 3 and I6 = 18 this gives (18 + 10) / 14 = 2. With I95 =
+    ''' 16 and I6 = 31 it gives (31 - 3) / 14 = 2. An I95 outside 0 to 16 matches no case and
     ''' leaves the preview unchanged.
     ''' </summary>
     Private Sub KUKEI1()
@@ -277,7 +279,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 3
                 Try
-                    SECNO = (I6 + 10) / 14
+                    SECNO = (I6 + 10 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument4
                     Me.Show()
@@ -290,7 +292,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 4
                 Try
-                    SECNO = (I6 + 9) / 14
+                    SECNO = (I6 + 9 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     ' From here on the document numbers do not follow I95. Case 6 goes back to
                     ' PrintDocument7, and cases 11 to 16 use 24, 26, 27, 28, 25 and 29, so the
@@ -306,7 +308,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 5
                 Try
-                    SECNO = (I6 + 8) / 14
+                    SECNO = (I6 + 8 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument10
                     Me.Show()
@@ -319,7 +321,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 6
                 Try
-                    SECNO = (I6 + 7) / 14
+                    SECNO = (I6 + 7 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument7
                     Me.Show()
@@ -332,7 +334,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 7
                 Try
-                    SECNO = (I6 + 6) / 14
+                    SECNO = (I6 + 6 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument11
                     Me.Show()
@@ -345,7 +347,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 8
                 Try
-                    SECNO = (I6 + 5) / 14
+                    SECNO = (I6 + 5 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument12
                     Me.Show()
@@ -360,7 +362,7 @@ Partial Public Class GOPRI
 
             Case 9
                 Try
-                    SECNO = (I6 + 4) / 14
+                    SECNO = (I6 + 4 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument14
                     Me.Show()
@@ -373,7 +375,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 10
                 Try
-                    SECNO = (I6 + 3) / 14
+                    SECNO = (I6 + 3 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument15
                     Me.Show()
@@ -386,7 +388,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 11
                 Try
-                    SECNO = (I6 + 2) / 14
+                    SECNO = (I6 + 2 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument24
                     Me.Show()
@@ -399,7 +401,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 12
                 Try
-                    SECNO = (I6 + 1) / 14
+                    SECNO = (I6 + 1 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument26
                     Me.Show()
@@ -413,7 +415,7 @@ Partial Public Class GOPRI
             Case 13
                 Try
                     ' With I95 = 13 the offset is zero, so I6 = 28 gives 28 / 14 = 2.
-                    SECNO = (I6 + 0) / 14
+                    SECNO = (I6 + 0 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument27
                     Me.Show()
@@ -426,7 +428,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 14
                 Try
-                    SECNO = (I6 - 1) / 14
+                    SECNO = (I6 - 1 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument28
                     Me.Show()
@@ -439,7 +441,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 15
                 Try
-                    SECNO = (I6 - 2) / 14
+                    SECNO = (I6 - 2 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument25
                     Me.Show()
@@ -452,7 +454,7 @@ Partial Public Class GOPRI
                 PrintPreviewControl1.Columns = 1
             Case 16
                 Try
-                    SECNO = (I6 - 3) / 14
+                    SECNO = (I6 - 3 + 8 * F9A) / 14
                     BPNON = I6 'DATA SORT OF TOK
                     PrintPreviewControl1.Document = PrintDocument29
                     Me.Show()
