@@ -1,0 +1,95 @@
+Imports System.Drawing.Printing
+
+Public Class ReportTests
+    Shared ReadOnly Short2 As Integer() = {4, 9, 10, 11, 24, 25}
+    Shared ReadOnly Long2 As Integer() = {4, 9, 10, 7, 11, 12, 14, 15, 24, 26, 27, 28, 25, 29}
+
+    <Fact>
+    Public Sub MixedRingRectanglePagesReachTheirRoutineSectionAndContentsLine()
+        Report.Project(2, False, True, True)
+        Using answers As New Dialogs(), g = Report.Open()
+            Assert.Equal(Report.Expected(Short2, Long2, Long2), Report.Pages(g, True))
+            Assert.Equal(37, g.NumericUpDown1.Maximum)
+            Assert.Equal(37, Report.Field(g, "BPNOM"))
+            ' Each contents line with a page number leads to that page.
+            For i As Integer = 0 To g.ListBox1.Items.Count - 1
+                Dim page = CInt(Val(g.ListBox1.Items(i)))
+                g.ListBox1.SelectedIndex = i
+                If page > 0 Then Assert.Equal(page, g.NumericUpDown1.Value)
+            Next
+            Assert.Empty(answers.Seen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Shape4PagesRepeatPerSectionAndItsFirstPageFindsItsFigure()
+        Report.Project(4, False, False)
+        Report.Put(15, 2, 32, 2)
+        Using answers As New Dialogs(), g = Report.Open()
+            Dim section = {4, 5, 6, 8, 16, 17, 19, 20, 22, 30, 23, 31, 32}
+            Assert.Equal(Report.Expected(section, section), Report.Pages(g, False))
+            Assert.Equal(29, Report.Field(g, "BPNOM"))
+            g.NumericUpDown1.Value = 1
+            g.PrintDocument1.PrintController = New PreviewPrintController()
+            g.PrintDocument1.Print()
+            Assert.EndsWith("Fig_KOS_2_2.BMP", GRAPPATH)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllPrintsEveryPageOfEverySection()
+        Report.Project(2, Enumerable.Repeat(False, 10).ToArray())
+        Using answers As New Dialogs(), g = Report.Open()
+            Dim printed As New List(Of String)
+            For Each prop In GetType(GOPRI).GetProperties(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(x) x.PropertyType Is GetType(PrintDocument))
+                Dim doc = CType(prop.GetValue(g), PrintDocument)
+                doc.PrintController = New PreviewPrintController()
+                AddHandler doc.EndPrint, Sub() printed.Add(Report.Number(g, doc) & If(printed.Count > 2, "/" & SECNO, ""))
+            Next
+            g.PrintPreviewControl1.Document = New PrintDocument()
+            g.Button1.PerformClick()
+            Assert.Equal(Report.Expected(Enumerable.Repeat(Short2, 10).ToArray()), printed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CirclePreviewShowsItsFigureTodayAndTheCompanyNameAndPrintsThroughTheQueue()
+        Report.Project(1, False, True)
+        Report.Put(803, 5, 838, 7)
+        Using answers As New Dialogs(), g = Report.Open()
+            g.PrintDocument1.PrintController = New PreviewPrintController()
+            g.PrintDocument1.Print()
+            Assert.EndsWith("Fig_EN.BMP", GRAPPATH)
+            Dim wait = Now.AddSeconds(1)
+            While Now < wait : Application.DoEvents() : End While
+            Assert.Equal(Today, g.DateTimePickerA.Value)
+            g.CheckBoxC.Checked = True
+            g.TextBoxC.Text = "試験建設"
+            g.ButtonC.PerformClick()
+            ' The preview has drawn page 1; 印刷 of the previewed page sends it to the queue.
+            g.NumericUpDown1.Value = 1
+            g.PrintPreviewControl1.Refresh()
+            Dim jobs = Queue()
+            g.Button4.PerformClick()
+            Assert.Equal(jobs + 1, Queue())
+            Assert.Empty(answers.Seen)
+        End Using
+        Using g = Report.Open()
+            Assert.Equal("試験建設", g.TextBoxC.Text)
+        End Using
+        Dim n = FreeFile(), doatu As Double, ringed As Double
+        FileOpen(n, savefile, OpenMode.Random)
+        FileGet(n, doatu, 803)
+        FileGet(n, ringed, 838)
+        FileClose(n)
+        Assert.Equal({5.0, 7.0}, {doatu, ringed})
+    End Sub
+
+    ''' <summary>How many jobs the default print queue has seen.</summary>
+    Private Shared Function Queue() As Integer
+        Dim info As New ProcessStartInfo("lpstat", "-W all -o") With {.RedirectStandardOutput = True, .UseShellExecute = False}
+        Using p = Process.Start(info)
+            Return p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+        End Using
+    End Function
+End Class
