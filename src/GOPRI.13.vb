@@ -484,8 +484,6 @@ Partial Public Class GOPRI
 
         End If
 
-        e.Graphics.Dispose()
-
         ze = Nothing
     End Sub
 

@@ -58,6 +58,9 @@ Public Class ReportTests
         Report.Put(803, 5, 838, 7)
         Using answers As New Dialogs(), g = Report.Open()
             g.PrintDocument1.PrintController = New PreviewPrintController()
+            ' Page 1 leaves its Graphics alive: the printer's controller ends the page on it
+            ' (a disposed one crashed Mono in cairo_show_page).
+            AddHandler g.PrintDocument1.PrintPage, Sub(s, e) Assert.NotNull(e.Graphics.Transform)
             g.PrintDocument1.Print()
             Assert.EndsWith("Fig_EN.BMP", GRAPPATH)
             Dim wait = Now.AddSeconds(1)
