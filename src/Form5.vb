@@ -549,7 +549,7 @@ Partial Public Class Form5
                 For K = 0 To .Items.Count - 1
                     .SetItemChecked(K, False)
                 Next
-                .ClearSelected()
+                .SelectedIndex = 0
             End With
         Next
     End Sub
