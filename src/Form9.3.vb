@@ -160,7 +160,7 @@ Partial Public Class Form9
 						P = P + T2 * DT(J, 2)
 					End If
 					
-					SL(I, 0) = CDbl(DT(I, 3) * (P + Q) - DT(I, 9))
+					SL(I, 0) = CDbl(DT(SN(I) - 1, 3) * (P + Q) - DT(SN(I) - 1, 9))
 					H(I, 13) = P
 				End If
 			Next I
@@ -197,7 +197,7 @@ Partial Public Class Form9
 					Next I1
 					T2 = H(I, 0) - T1
 					P = P + T2 * DT(J, 2)
-					SL(I, 0) = CDbl(DT(I, 3) * (P + Q) - DT(I, 9))
+					SL(I, 0) = CDbl(DT(SN(I) - 1, 3) * (P + Q) - DT(SN(I) - 1, 9))
 					H(I, 13) = P
 				End If
 			Next I

@@ -126,6 +126,25 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
+    Public Sub ASectionBelowTheFirstLayerTakesItsLayersCoefficient()
+        Inputs(1)
+        ' Layers 1 m and 9 m (γ 18); sections at 1, 2 and 3 m: the third lies in layer 2, not "layer 3".
+        D(9) = 2 : DT(0, 0) = 1 : DT(0, 6) = 1 : DT(1, 0) = 9 : DT(1, 2) = 18 : DT(1, 6) = 9 : HS(0) = 1 : HS(1) = 10
+        Dim n = FreeFile()
+        FileOpen(n, savefile, OpenMode.Random)
+        FilePut(n, D(9), 12)
+        For c = 0 To 9 : FilePut(n, DT(0, c), 110 + c) : FilePut(n, DT(1, c), 120 + c) : Next
+        FilePut(n, HS(0), 220) : FilePut(n, HS(1), 221)
+        FileClose(n)
+        Form5Ok(3)
+        Using f As New Form9()
+            f.Show()
+            f.Button903.PerformClick()
+            Assert.Equal(0.5 * (18 * 3 + 10), SL(2, 0), 9)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CalculationOfTenOvalSectionsRuns()
         Inputs(3)
         Form5Ok(10)
