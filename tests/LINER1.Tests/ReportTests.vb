@@ -88,11 +88,11 @@ Public Class ReportTests
         Assert.Equal({5.0, 7.0}, {doatu, ringed})
     End Sub
 
-    ''' <summary>How many jobs the default print queue has seen.</summary>
+    ''' <summary>The number of the last job the print queue has seen (CUPS keeps only the last 500).</summary>
     Private Shared Function Queue() As Integer
         Dim info As New ProcessStartInfo("lpstat", "-W all -o") With {.RedirectStandardOutput = True, .UseShellExecute = False}
         Using p = Process.Start(info)
-            Return p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+            Return p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(line) CInt(Val(line.Split(" "c)(0).Split("-"c).Last()))).DefaultIfEmpty(0).Max()
         End Using
     End Function
 End Class
