@@ -284,9 +284,9 @@ Partial Public Class Form9
 					Else
 						U2 = -SL(I, 0) * D(3) / 2
 						U3 = -MN(I, 4)
-						Y1 = Math.Sqrt(U2 ^ 2 - 4 * U1 * U3)
-						X1 = (-U2 + Y1) / (2 * U1)
-						X2 = (-U2 - Y1) / (2 * U1)
+						A = Math.Sqrt(U2 ^ 2 - 4 * U1 * U3)
+						D1 = (-U2 + A) / (2 * U1)
+						D2 = (-U2 - A) / (2 * U1)
 						If D1 > D2 Then
 							D1 = D2
 						End If

@@ -145,6 +145,28 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
+    Public Sub RectangleShortSideJointPositionIsTheShortSidesOwnRoot()
+        Inputs(2)
+        D(11) = 4
+        Dim n = FreeFile()
+        FileOpen(n, savefile, OpenMode.Random) : FilePut(n, D(11), 14) : FileClose(n)
+        Using answers As New Dialogs("Yes"), f As New Form5()
+            f.Show()
+            f.TextBox501.Text = "1" : f.TextBox1.Text = "5" : f.CheckedListBox1.SelectedIndex = 2
+            f.RadioButton1.PerformClick() : f.CheckedListBox11.SelectedIndex = 5 : f.TextBox2.Text = "1.5"
+            f.TextBox21.Text = "1" : f.TextBox22.Text = "2" : f.TextBox23.Text = "9" : f.TextBox24.Text = "4"
+            f.Button501.PerformClick()
+        End Using
+        Using f As New Form9()
+            f.Show()
+            f.Button903.PerformClick()
+        End Using
+        ' p = 50, a = 3, b = 4, k = 0.75: smaller root of p/2·x² − p·a/2·x + (k² − k + 1)·p·b²/12 = 0.
+        Dim c = (0.75 ^ 2 - 0.75 + 1) / 12 * 50 * 16
+        Assert.Equal((75 - Math.Sqrt(75 ^ 2 - 4 * 25 * c)) / 50, MN(0, 49), 9)
+    End Sub
+
+    <Fact>
     Public Sub CalculationOfTenOvalSectionsRuns()
         Inputs(3)
         Form5Ok(10)
