@@ -73,6 +73,19 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
+    Public Sub ANewProjectsSectionTakesTheShownPlateWithoutAClickInTheList()
+        Inputs(1)
+        NEWF = 999999
+        Using answers As New Dialogs("Yes"), f As New Form5()
+            f.Show()
+            f.TextBox501.Text = "1" : f.TextBox1.Text = "5" : f.RadioButton2.PerformClick()
+            f.Button501.PerformClick()
+            Assert.Contains("入力終了ＯＫ", answers.Seen)
+        End Using
+        Assert.Equal({5.0, 0.0, L(0, 0)}, {Fresh.Stored(240), Fresh.Stored(241), Fresh.Stored(870)})
+    End Sub
+
+    <Fact>
     Public Sub EachRingPairOpensAndLocksItsSectionsBoxes()
         Inputs(2)
         Using f As New Form5()
