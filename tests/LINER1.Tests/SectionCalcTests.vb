@@ -73,6 +73,19 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
+    Public Sub ANewProjectsSectionTakesTheShownPlateWithoutAClickInTheList()
+        Inputs(1)
+        NEWF = 999999
+        Using answers As New Dialogs("Yes"), f As New Form5()
+            f.Show()
+            f.TextBox501.Text = "1" : f.TextBox1.Text = "5" : f.RadioButton2.PerformClick()
+            f.Button501.PerformClick()
+            Assert.Contains("入力終了ＯＫ", answers.Seen)
+        End Using
+        Assert.Equal({5.0, 0.0, L(0, 0)}, {Fresh.Stored(240), Fresh.Stored(241), Fresh.Stored(870)})
+    End Sub
+
+    <Fact>
     Public Sub EachRingPairOpensAndLocksItsSectionsBoxes()
         Inputs(2)
         Using f As New Form5()
@@ -142,6 +155,28 @@ Public Class SectionCalcTests
             f.Button903.PerformClick()
             Assert.Equal(0.5 * (18 * 3 + 10), SL(2, 0), 9)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RectangleShortSideJointPositionIsTheShortSidesOwnRoot()
+        Inputs(2)
+        D(11) = 4
+        Dim n = FreeFile()
+        FileOpen(n, savefile, OpenMode.Random) : FilePut(n, D(11), 14) : FileClose(n)
+        Using answers As New Dialogs("Yes"), f As New Form5()
+            f.Show()
+            f.TextBox501.Text = "1" : f.TextBox1.Text = "5" : f.CheckedListBox1.SelectedIndex = 2
+            f.RadioButton1.PerformClick() : f.CheckedListBox11.SelectedIndex = 5 : f.TextBox2.Text = "1.5"
+            f.TextBox21.Text = "1" : f.TextBox22.Text = "2" : f.TextBox23.Text = "9" : f.TextBox24.Text = "4"
+            f.Button501.PerformClick()
+        End Using
+        Using f As New Form9()
+            f.Show()
+            f.Button903.PerformClick()
+        End Using
+        ' p = 50, a = 3, b = 4, k = 0.75: smaller root of p/2·x² − p·a/2·x + (k² − k + 1)·p·b²/12 = 0.
+        Dim c = (0.75 ^ 2 - 0.75 + 1) / 12 * 50 * 16
+        Assert.Equal((75 - Math.Sqrt(75 ^ 2 - 4 * 25 * c)) / 50, MN(0, 49), 9)
     End Sub
 
     <Fact>
