@@ -11,17 +11,6 @@ Public Class OvalTests
         110, 4, 112, 18, 113, 0.5, 116, 4, 120, 16, 122, 20, 123, 0.4, 126, 16, 220, 4, 221, 20, 800, 10, 803, 82,
         1614, 4014, 1620, 37.5, 1621, 150, 1641, 472000, 1645, 200, 1820, 99}
 
-    Private Shared Sub Put(values As Double())
-        savefile = Path.Combine(Application.StartupPath, "LINER1DAT.LIR")
-        Dim n = FreeFile()
-        FileOpen(n, savefile, OpenMode.Random)
-        For k = 0 To values.Length - 1 Step 2
-            FilePut(n, values(k + 1), CInt(values(k)))
-        Next
-        FileClose(n)
-        NEWF = 99999
-    End Sub
-
     ''' <summary>Types two levels into a shown Form6 (depths 2 and the given second depth).</summary>
     Private Shared Sub Enter(f As Form6, secondDepth As String)
         f.TextBox601.Text = "2" : f.TextBox602.Text = "2" : f.TextBox603.Text = "2" : f.TextBox604.Text = "4"
@@ -36,7 +25,7 @@ Public Class OvalTests
     <Fact>
     Public Sub Form6OkSavesLevelsAndDerivedValues()
         Fresh.Start()
-        Put(Project)
+        Report.Put(Project) : NEWF = 99999
         NEW6 = 999
         Using answers As New Dialogs(), f As New Form6()
             f.Show()
@@ -55,7 +44,7 @@ Public Class OvalTests
     <Fact>
     Public Sub Form6RefusesADepthAboveTheLevelBefore()
         Fresh.Start()
-        Put(Project)
+        Report.Put(Project) : NEWF = 99999
         NEW6 = 999
         Using answers As New Dialogs(), f As New Form6()
             f.Show()
@@ -71,7 +60,7 @@ Public Class OvalTests
     <Fact>
     Public Sub Form10CalculationShowsHandComputedValuesForTheFirstLevel()
         Fresh.Start()
-        Put(Project)
+        Report.Put(Project) : NEWF = 99999
         NEW6 = 999
         Using answers As New Dialogs(), f6 As New Form6()
             f6.Show()
@@ -112,7 +101,7 @@ Public Class OvalTests
     Public Sub Form10TakesTheOverburdenDownTo15mUnderThe15mRule()
         Fresh.Start()
         ' 15 m rule, excavation 19 m: 11 m of the second layer lie above 15 m.
-        Put(Project) : Put({5, 1, 29, 19, 126, 11})
+        Report.Put(Project) : Report.Put(5, 1, 29, 19, 126, 11) : NEWF = 99999
         NEW6 = 999
         Using answers As New Dialogs(), f6 As New Form6()
             f6.Show()

@@ -1,6 +1,3 @@
-Imports System.Drawing.Printing
-Imports System.Reflection
-
 ''' <summary>
 ''' Puts a project's records straight into the fresh working file (record numbers as in the
 ''' program's FileGet blocks: D(k) is record k+3, H(i,j) is 240+20i+j) and opens the report.

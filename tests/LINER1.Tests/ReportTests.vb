@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 Public Class ReportTests
     Shared ReadOnly Short2 As Integer() = {4, 9, 10, 11, 24, 25}
     Shared ReadOnly Long2 As Integer() = {4, 9, 10, 7, 11, 12, 14, 15, 24, 26, 27, 28, 25, 29}
