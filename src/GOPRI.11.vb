@@ -12,8 +12,8 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' Mono's preview leaves its own controller on the document it previewed: give it back the
-        ' standard one so that it prints.
-        PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
+        ' report's one so that it prints.
+        PrintPreviewControl1.Document.PrintController = MonoPrintController.ForThisRuntime()
         ' NumericUpDown.Value is a Decimal, and assigning it converts it to the type of I6. I6
         ' stays one-based because the print branch passes it on unchanged as BPNON.
         I6 = NumericUpDown1.Value

@@ -8,8 +8,8 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' Mono's preview leaves its own controller on the document it previewed: give it back the
-        ' standard one so that it prints.
-        PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
+        ' report's one so that it prints.
+        PrintPreviewControl1.Document.PrintController = MonoPrintController.ForThisRuntime()
         Try
             ' Only this first Print is inside the Try. If it fails, the user gets the
             ' printer-not-ready message and nothing else prints. The later Print calls are not
@@ -455,7 +455,7 @@ Partial Public Class GOPRI
 
         ' ScaleTransform multiplies onto the current transform. Without this reset, the scale
         ' would compound with any transform already on the Graphics.
-        g.ResetTransform()
+        MonoPrintController.ResetTransform(g)
         ' The draw position is divided by the scale, because the transform multiplies it back. For
         ' example, PLANX = 100 and VIEWSCALE = 0.2 give 500, which lands at 100 on the device.
         ' VIEWSCALE must not be 0.
@@ -513,7 +513,7 @@ Partial Public Class GOPRI
         Dim g As Drawing.Graphics = VITEI
         Dim bi As New System.Drawing.Bitmap(GRAPPATH)
 
-        g.ResetTransform()
+        MonoPrintController.ResetTransform(g)
 
         ' The scale here is a fixed 0.2, not VIEWSCALE.
         g.ScaleTransform(0.2, 0.2)
@@ -533,7 +533,7 @@ Partial Public Class GOPRI
         Dim gl As Drawing.Graphics = VI2
         Dim bil As New System.Drawing.Bitmap(GRAPPATHL)
 
-        gl.ResetTransform()
+        MonoPrintController.ResetTransform(gl)
         ' The same offset rule applies as for the GRAPPATH image, using PLANX1 and PLANY1 for the
         ' GRAPPATHL image.
         PLANXX1 = PLANX1 / VIEWSCALE
@@ -577,7 +577,7 @@ Partial Public Class GOPRI
         Dim gr As Drawing.Graphics = VI3
         Dim bir As New System.Drawing.Bitmap(GRAPPATHR)
 
-        gr.ResetTransform()
+        MonoPrintController.ResetTransform(gr)
         ' The same offset rule applies, using PLANX2 and PLANY2 for the GRAPPATHR image.
         PLANXX2 = PLANX2 / VIEWSCALE
         PLANYY2 = PLANY2 / VIEWSCALE

@@ -14,6 +14,13 @@ Partial Public Class GOPRI
     ''' designer put it.
     ''' </summary>
     Private Sub GOPRI_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        MonoPrintController.Attach(PrintDocument1, PrintDocument2, PrintDocument3, PrintDocument4,
+            PrintDocument5, PrintDocument6, PrintDocument7, PrintDocument8, PrintDocument9,
+            PrintDocument10, PrintDocument11, PrintDocument12, PrintDocument13, PrintDocument14,
+            PrintDocument15, PrintDocument16, PrintDocument17, PrintDocument18, PrintDocument19,
+            PrintDocument20, PrintDocument21, PrintDocument22, PrintDocument23, PrintDocument24,
+            PrintDocument25, PrintDocument26, PrintDocument27, PrintDocument28, PrintDocument29,
+            PrintDocument30, PrintDocument31, PrintDocument32, PrintDocument33, PrintDocument34)
         If NEWF = 999 Then
             Exit Sub
         End If

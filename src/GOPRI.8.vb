@@ -10,8 +10,8 @@ Partial Public Class GOPRI
     ''' </summary>
     Private Sub PageSet()
         ' Mono's preview leaves its own controller on the document it previewed: give it back the
-        ' standard one so that it prints.
-        PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
+        ' report's one so that it prints.
+        PrintPreviewControl1.Document.PrintController = MonoPrintController.ForThisRuntime()
         ' I6 is the page number as shown in the control and is one-based.
         I6 = NumericUpDown1.Value
         ' I8 is zero-based, so the first page is 0. A control value of 0 or less makes I8

@@ -86,6 +86,43 @@ Public Class ReportTests
         Assert.Equal({5.0, 7.0}, {doatu, ringed})
     End Sub
 
+    <Fact>
+    Public Sub PrintedPageKeepsThePreviewsLayout()
+        Report.Project(1, False)
+        Using answers As New Dialogs(), g = Report.Open()
+            Dim preview As New PreviewPrintController()
+            g.PrintDocument1.PrintController = preview
+            g.PrintDocument1.Print()
+            Dim page = CType(preview.GetPreviewPageInfo()(0).Image, Bitmap)
+            Dim previewed = RightmostInk(page.Width, page.Height, Function(x, y) page.GetPixel(x, y).GetBrightness() < 0.5)
+            g.NumericUpDown1.Value = 1
+            g.Button4.PerformClick()
+            ' The queue's PDF lands in ~/PDF of the user's own home (cups-pdf); ghostscript draws
+            ' it at 100 dpi, one pixel to the hundredth of an inch, as the preview is drawn.
+            Dim home = File.ReadAllLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(f) f(0) = Environment.UserName)(5)
+            Dim folder = Path.Combine(home, "PDF"), job = "*-job_" & Queue() & ".pdf"
+            Dim pgm = Path.GetTempFileName(), wait = Now.AddSeconds(30), printed As Byte() = {}
+            Do
+                Threading.Thread.Sleep(500)
+                Dim pdf = If(Directory.Exists(folder), Directory.GetFiles(folder, job).FirstOrDefault(), Nothing)
+                If pdf IsNot Nothing AndAlso Process.Start("gs", "-q -sDEVICE=pgmraw -r100 -o " & pgm & " " & pdf).WaitForExit(10000) Then printed = File.ReadAllBytes(pgm)
+            Loop Until printed.Length > 0 OrElse Now > wait
+            ' P5, a comment, <width> <height>, 255, then one byte a pixel.
+            Dim size = Text.Encoding.ASCII.GetString(printed, 0, 100).Split(vbLf(0)).Where(Function(l) Not l.StartsWith("#")).ElementAt(1).Split(" "c)
+            Dim w = CInt(size(0)), h = CInt(size(1)), start = printed.Length - w * h
+            Assert.InRange(RightmostInk(w, h, Function(x, y) printed(start + y * w + x) < 128), previewed - 3, previewed + 3)
+        End Using
+    End Sub
+
+    Private Shared Function RightmostInk(width As Integer, height As Integer, ink As Func(Of Integer, Integer, Boolean)) As Integer
+        For x As Integer = width - 1 To 0 Step -1
+            For y As Integer = 0 To height - 1 Step 2
+                If ink(x, y) Then Return x
+            Next
+        Next
+        Return -1
+    End Function
+
     ''' <summary>The number of the last job the print queue has seen (CUPS keeps only the last 500).</summary>
     Private Shared Function Queue() As Integer
         Dim info As New ProcessStartInfo("lpstat", "-W all -o") With {.RedirectStandardOutput = True, .UseShellExecute = False}
