@@ -193,9 +193,8 @@ Partial Public Class GOPRI
             DAT2 = "   " & PR(J10) & " × " & PR(38)
             DAT3 = Format(D(36) * D(14), "##,##0.0")
 
-            ' As in the plate check, the absolute value of SL(I, 12) is compared with D(36)*D(14),
-            ' and equality is OK.
-            If Math.Abs(SL(I, 12)) > D(36) * D(14) Then
+            ' The printed stress PR(J14) is SL(I, 23); equality with D(36)*D(14) is OK.
+            If Math.Abs(SL(I, 23)) > D(36) * D(14) Then
                 DAT10 = "＝ " & PR(J14) & " N/mm^2  >  τab ＝ " & DAT3 & " N/mm^2  ------ NG "         '判定
             Else
                 DAT10 = "＝ " & PR(J14) & " N/mm^2  <  τab ＝ " & DAT3 & " N/mm^2  ------ OK "         '判定

@@ -114,6 +114,22 @@ Public Class ReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub JointBoltPageJudgesTheStressItPrints()
+        ' Section 1's bolt stress SL(0, 23) (record 463) against τab = D(36) * D(14) = 90.
+        For Each stress In {135.21, 60.0}
+            Report.Project(2, True)
+            Report.Put(17, 1, 39, 90, 463, stress)
+            Using answers As New Dialogs(), g = Report.Open()
+                SECNO = 1
+                g.PrintDocument28.PrintController = New PreviewPrintController()
+                g.PrintDocument28.Print()
+                Assert.Equal("＝ " & PR(463) & If(stress > 90, " N/mm^2  >  τab ＝ 90.0 N/mm^2  ------ NG ", " N/mm^2  <  τab ＝ 90.0 N/mm^2  ------ OK "), DAT10)
+                Assert.Equal(stress, Val(PR(463)))
+            End Using
+        Next
+    End Sub
+
     Private Shared Function RightmostInk(width As Integer, height As Integer, ink As Func(Of Integer, Integer, Boolean)) As Integer
         For x As Integer = width - 1 To 0 Step -1
             For y As Integer = 0 To height - 1 Step 2
