@@ -799,10 +799,11 @@ Last:
 
         End If
 
-        DialogResult = DialogResult.OK
+        ' The report shows itself as it builds its first page, so it opens beside the menu as the
+        ' 印刷 button opens it.
         Dim Prnt As New GOPRI()
-        Prnt.ShowDialog()
-        ShowAgain(Prnt)
+        Me.AddOwnedForm(Prnt)
+        Prnt.Show()
 
     End Sub
 
@@ -834,13 +835,25 @@ Last:
     End Sub
 
     ''' <summary>
-    ''' A screen left without its OK or back path (closed from its title bar) returns to this
-    ''' menu instead of closing it too.
+    ''' A screen left without its OK or back path (closed from its title bar) returns to a new
+    ''' menu, as its OK path does.
     ''' </summary>
     Private Sub ShowAgain(ByVal screen As Form)
         If screen.DialogResult <> DialogResult.OK Then
-            DialogResult = DialogResult.None
-            Me.Visible = True
+            Me.Visible = False
+            Dim menu As New Form1()
+            menu.ShowDialog()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The menu closed from its title bar ends the program as 終了 does; cancelling its question
+    ''' keeps the menu.
+    ''' </summary>
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing AndAlso DialogResult <> DialogResult.OK AndAlso Me.Visible Then
+            MenuItem14_Click(sender, e)
+            e.Cancel = True
         End If
     End Sub
 
@@ -895,6 +908,7 @@ Last:
         Me.Visible = False
         Dim Form1 As New LoginForm1()
         Form1.ShowDialog()
+        ShowAgain(Form1)
     End Sub
     Private Sub Form1_Load_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
 

@@ -111,7 +111,7 @@ Public Class Form17
             Msg = MsgBox("ユーザ名は" & UserID & "です", MsgBoxStyle.OkCancel, "ユーザ名の確認")
             If Msg = vbCancel Then
                 UserID = InputBox("ユーザー名を入力してください", "ユーザー名入力画面", "")
-                TextBox1.Text = UserID
+                TextBoxUser02.Text = UserID
             End If
         End If
         TextBoxUser04.Text = Password
@@ -124,7 +124,7 @@ Public Class Form17
             Msg = MsgBox("ライセンスキーは" & Password & "です", MsgBoxStyle.OkCancel, "ライセンスキーの確認")
             If Msg = vbCancel Then
                 Password = InputBox("ライセンスキーを入力してください", "ライセンスキー入力画面", "")
-                TextBox2.Text = Password
+                TextBoxUser04.Text = Password
             End If
         End If
 ' Only a key equal to KEY_(0) or KEY_(5) leaves this loop. An OkOnly box always answers vbOK, so a
@@ -154,7 +154,7 @@ TEST2:
             If Msg = vbOK Then
                 PW4 = 2 : PW2 = 1 : PW3 = 0
                 Password = InputBox("ライセンスキーを入力してください", "ライセンスキー入力画面", "")
-                TextBox2.Text = Password
+                TextBoxUser04.Text = Password
                 GoTo TEST2
             End If
         End If

@@ -213,8 +213,7 @@ Public Class LoginForm1
                 Password = InputBox("ライセンスキーを入力してください", "ライセンスキー入力画面")
                 If Password = "" Then
                     MsgBox("ライセンスを入力しない選択をしましたので終了します。")
-                    Me.Close()
-                    GoTo 20
+                    End
 
                 Else
                 End If
@@ -322,7 +321,7 @@ Public Class LoginForm1
                 If UserID = "" Then
 
                     MsgBox("ユーザー名を入力しない選択をしましたので終了します。")
-                    Me.Close()
+                    End
 
                 End If
 
@@ -336,7 +335,7 @@ Public Class LoginForm1
                 If UserID = "" Then
                     MsgBox("ユーザー名を入力しない選択をしましたので終了します。")
 
-                    Me.Close()
+                    End
                 End If
                 TextBox1.Text = UserID
 
@@ -360,7 +359,7 @@ Public Class LoginForm1
                 If Password = "" Then
                     MsgBox("ライセンスキーを入力しない選択をしましたので終了します。")
 
-                    Me.Close()
+                    End
 
                 End If
 
@@ -372,7 +371,7 @@ Public Class LoginForm1
                 If Password = "" Then
                     MsgBox("ライセンスキーを入力しない選択をしましたので終了します。")
 
-                    Me.Close()
+                    End
 
                 End If
 
@@ -431,9 +430,10 @@ Public Class LoginForm1
                 If KARIPW = "" Then
                     Msg = MsgBox("ライセンスキーを入力しない選択をしましたので終了します。")
 
-                    Me.Close()
+                    End
 
                 End If
+                TextBox2.Text = KARIPW
 
             End If
         Else
@@ -444,7 +444,7 @@ Public Class LoginForm1
                 If KARIPW = "" Then
                     Msg = MsgBox("ライセンスキーを入力しない選択をしましたので終了します。")
 
-                    Me.Close()
+                    End
 
                 End If
                 TextBox2.Text = KARIPW

@@ -3,7 +3,7 @@
 ''' Answers the program's modal MsgBox and InputBox windows while a real handler runs: each box
 ''' takes the next answer (a button's text, or the text typed into an InputBox); with no answer
 ''' left, a box is closed with its first button. The texts of the boxes seen are kept in Seen.
-''' A main menu that a screen opens modally is closed as it appears.
+''' A main menu that a screen opens modally is closed (OK) as it appears.
 ''' </summary>
 Friend NotInheritable Class Dialogs
     Implements IDisposable
@@ -21,29 +21,39 @@ Friend NotInheritable Class Dialogs
     End Sub
 
     Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
-        For Each f As Form In Application.OpenForms
-            ' Mono's MsgBox is a MessageBoxForm, its file dialogs a DialogForm, and its InputBox a
-            ' plain Form with a Label and a TextBox.
-            Dim kind = f.GetType().Name
-            If f.Visible AndAlso f.Modal AndAlso TypeOf f Is Form1 Then
-                ' A screen's OK or back path opens the main menu modally: it is closed again.
-                Seen.Add("(Form1)")
-                f.Close()
-                Exit For
-            End If
-            If Not f.Visible OrElse Not (kind.Contains("MessageBox") OrElse kind = "DialogForm" OrElse f.GetType() Is GetType(Form)) Then Continue For
-            Seen.Add(If(Field(f, "msgbox_text"), Controls(f).OfType(Of Label)().Select(Function(x) x.Text).FirstOrDefault()) & "")
-            Dim answer = If(Answers.Count > 0, Answers.Dequeue()(), Nothing)
-            Dim entry = Controls(f).FirstOrDefault(Function(x) TypeOf x Is TextBox OrElse (x.GetType() Is GetType(ComboBox) AndAlso CType(x, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
-            If entry IsNot Nothing Then
-                entry.Text = answer
-                answer = If(kind = "DialogForm" AndAlso answer = "", "Cancel", Nothing)
-            End If
-            Dim buttons = Controls(f).OfType(Of Button)().ToList()
-            Dim button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(answer, "")), If(buttons.FirstOrDefault(Function(b) {"OK", "Save", "Open"}.Contains(b.Text)), buttons.FirstOrDefault()))
-            button.PerformClick()
-            Exit For
-        Next
+        ' Only the topmost window is answered: a box, or a main menu that a screen opened.
+        Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible)
+        If f Is Nothing Then Return
+        ' Mono's MsgBox is a MessageBoxForm, its file dialogs a DialogForm, and its InputBox a
+        ' plain Form with a Label and a TextBox.
+        Dim kind = f.GetType().Name
+        If f.Modal AndAlso TypeOf f Is Form1 Then
+            ' A screen's OK or back path opens the main menu modally: it is closed again.
+            Seen.Add("(Form1)")
+            f.DialogResult = DialogResult.OK
+            Return
+        End If
+        If Not (kind.Contains("MessageBox") OrElse kind = "DialogForm" OrElse f.GetType() Is GetType(Form)) Then Return
+        Seen.Add(If(Field(f, "msgbox_text"), Controls(f).OfType(Of Label)().Select(Function(x) x.Text).FirstOrDefault()) & "")
+        Dim answer = If(Answers.Count > 0, Answers.Dequeue()(), Nothing)
+        Dim entry = Controls(f).FirstOrDefault(Function(x) TypeOf x Is TextBox OrElse (x.GetType() Is GetType(ComboBox) AndAlso CType(x, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+        If entry IsNot Nothing Then
+            entry.Text = answer
+            answer = If(kind = "DialogForm" AndAlso answer = "", "Cancel", Nothing)
+        End If
+        Dim buttons = Controls(f).OfType(Of Button)().ToList()
+        Dim button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(answer, "")), If(buttons.FirstOrDefault(Function(b) {"OK", "Save", "Open"}.Contains(b.Text)), buttons.FirstOrDefault()))
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>Shows a form modally, as the program does, and runs each step in turn from its message loop.</summary>
+    Public Shared Sub ShowDialog(form As Form, ParamArray steps() As Action)
+        Dim queue As New Queue(Of Action)(steps)
+        Using stepper As New Timer With {.Interval = 100}
+            AddHandler stepper.Tick, Sub() If queue.Count > 0 Then form.BeginInvoke(queue.Dequeue())
+            stepper.Start()
+            form.ShowDialog()
+        End Using
     End Sub
 
     Private Shared Function Controls(c As Control) As IEnumerable(Of Control)

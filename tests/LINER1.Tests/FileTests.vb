@@ -90,18 +90,53 @@ Public Class FileTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The menu opened modally, as the login opens it: a screen closed from its title bar, the
+    ''' report's 閉じる and the login screen closed from its title bar each leave one visible menu.
+    ''' </summary>
     <Fact>
-    Public Sub AScreenClosedFromItsTitleBarLeavesTheMenuVisible()
+    Public Sub ScreensLeftWithoutTheirOKPathLeaveOneVisibleMenu()
+        Report.Project(1, False)
+        NEWF = 99999
+        Dim menus As New List(Of Integer)
+        Dim count = Sub() menus.Add(Application.OpenForms.OfType(Of Form1)().Count(Function(f) f.Visible))
+        Dim leave = Sub() Application.OpenForms.OfType(Of Form1)().Single(Function(f) f.Visible).DialogResult = DialogResult.OK
+        Dim menu As New Form1()
+        Dialogs.ShowDialog(menu, Sub() menu.Button101.PerformClick(), Sub() Application.OpenForms.OfType(Of Form2)().Single().Close(), count, leave)
+        menu = New Form1()
+        Dialogs.ShowDialog(menu, Sub() menu.MenuItem12.PerformClick(), Sub() Application.OpenForms.OfType(Of GOPRI)().Single().Button2.PerformClick(), count, leave)
+        Assert.Equal({1, 1}, menus)
+        menu = New Form1()
+        Dim answers As Dialogs = Nothing
+        Dim closeLogin = Function()
+                             Dim login = Application.OpenForms.OfType(Of LoginForm1)().Last()
+                             AddHandler login.Shown, Sub() login.BeginInvoke(New Action(AddressOf login.Close))
+                             Return KEY_(0)
+                         End Function
+        Dialogs.ShowDialog(menu, Sub()
+                                     answers = New Dialogs("OK", "OK", "OK", closeLogin)
+                                     menu.Button1.PerformClick()
+                                 End Sub)
+        answers.Dispose()
+        Assert.Equal("(Form1)", answers.Seen.Last())
+    End Sub
+
+    <Fact>
+    Public Sub TheMenuClosedFromItsTitleBarAsksAsExitDoes()
         Fresh.Start()
         NEWF = 99999
-        Using closer As New Timer With {.Interval = 40}, menu As New Form1()
-            AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of Form2)().ToList().ForEach(Sub(f) f.Close())
-            closer.Start()
-            menu.Show()
-            menu.Button101.PerformClick()
-            Assert.True(menu.Visible)
-            Assert.Equal(DialogResult.None, menu.DialogResult)
-        End Using
+        Dim menu As New Form1(), answers As Dialogs = Nothing
+        Dialogs.ShowDialog(menu, Sub()
+                                     answers = New Dialogs("Cancel")
+                                     menu.Close()
+                                 End Sub)
+        answers.Dispose()
+        ' Cancel keeps the menu open (the answerer then leaves it with OK); No ends the program.
+        Assert.StartsWith("終了時上書き保存しますか", answers.Seen(0))
+        Assert.Equal("(Form1)", answers.Seen(1))
+        Dim printed = Child.Run("close menu", "No")
+        Assert.DoesNotContain("went on", printed)
+        Assert.StartsWith("終了時上書き保存しますか", printed)
     End Sub
 
 End Class

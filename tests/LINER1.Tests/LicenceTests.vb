@@ -85,6 +85,36 @@ Public Class LicenceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Each says that the program ends, and it ends (in a process of its own): the key left empty
+    ''' at the first start, and at ログイン the user name or the re-entered key left empty.
+    ''' </summary>
+    <Fact>
+    Public Sub AnEmptyKeyOrUserNameEndsTheProgram()
+        Dim noKey = "ライセンスキーを入力しない選択をしましたので終了します。"
+        For Each path In {({"start", "OK", "OK", "OK", ""}, noKey),
+                          ({"log in", "OK", "OK", "OK", "KEY0", "OK", "OK", ""}, "ユーザー名を入力しない選択をしましたので終了します。"),
+                          ({"log in", "OK", "OK", "OK", "KEY0", "OK", "OK", "taro", "Cancel", ""}, noKey)}
+            Fresh.Start()
+            Dim printed = Child.Run(path.Item1)
+            Assert.DoesNotContain("went on", printed)
+            Assert.EndsWith(path.Item2, printed.TrimEnd())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub VersionInformationShowsAReenteredNameAndKeyInTheirOwnBoxes()
+        LogIn()
+        Fresh.Store(835, "taro")
+        Fresh.Store(837, "OLD-KEY")
+        Using answers As New Dialogs("Cancel", "hanako", "Cancel", Function() KEY_(0)), info As New Form17()
+            info.Show()
+            Application.DoEvents()
+            Assert.Equal({"hanako", KEY_(0)}, {info.TextBoxUser02.Text, info.TextBoxUser04.Text})
+            Assert.NotEqual("hanako", info.TextBox1.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub InstallerRegistersTheTrialOnceAndKeepsAnExistingOne()
         Fresh.Start()

@@ -9,6 +9,8 @@ Public Class StartTests
             Assert.True(login.Visible)
             Assert.Contains(answers.Seen, Function(s) s.StartsWith("試用期間内です。試用期間残り:　30 日です"))
             Assert.Equal(KEY_(0), KARIPW)
+            ' The key typed when asked stands in the key box, so that ログイン does not ask again.
+            Assert.Equal(KEY_(0), login.TextBox2.Text)
         End Using
     End Sub
 
