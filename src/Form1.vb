@@ -397,6 +397,7 @@ Public Class Form1
         Else
             filenum = FreeFile()
             filename = SaveFileDialog1.FileName
+            Named()
 
             FileOpen(filenum, filename, OpenMode.Random)
 
@@ -490,7 +491,7 @@ Public Class Form1
         '既設ファイルを開く
 
         OpenFileDialog1.Filter = "ファイル (*.LIR)|*.LIR"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         If OpenFileDialog1.FileName = "" Then
         Else
@@ -717,8 +718,8 @@ Public Class Form1
                 FileClose(filenum)
             End Try
         End If
-' Execution reaches here after a successful read, after a cancelled dialog and after a failed
-' read. In every case the flags are set to values other than 999.
+' Execution reaches here after a successful read and after a failed read. In both cases the flags
+' are set to values other than 999.
 Last:
         NEWF = 99999
         NEW1 = 9999
@@ -968,6 +969,7 @@ Last:
         Else
             filenum = FreeFile()
             filename = SaveFileDialog1.FileName
+            Named()
 
             FileOpen(filenum, filename, OpenMode.Random)
 
@@ -1137,7 +1139,25 @@ Last:
             Next
 
             FileClose(filenum)
+
+            ' The new file becomes the open project: 上書き保存 copies to the path in record 2898.
+            filenum = FreeFile()
+            FileOpen(filenum, savefile, OpenMode.Random)
+            FilePut(filenum, filename, 834, False)       'ファイル名称
+            FilePut(filenum, filename, 2898, False)       'ファイル名称
+            FilePut(filenum, FilenameDir1, 2899, False)       'ファイル名称
+            FilePut(filenum, FilenameDir, 2900, False)       'ファイル名称
+            FileClose(filenum)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The chosen project file's name goes into the title and the name variables, as Open sets them.
+    ''' </summary>
+    Private Sub Named()
+        FilenameDir1 = System.IO.Path.GetFileName(filename)
+        FilenameDir = FilenameDir1.TrimEnd(".", "L", "I", "R").TrimEnd(" ")
+        Me.Text = "ライナープレートの設計" & " (" & FilenameDir & ")"
     End Sub
     '2003.2.10
 

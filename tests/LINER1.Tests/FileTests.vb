@@ -63,6 +63,30 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub NewAndSaveAsMakeTheirFileTheOpenProjectAndACancelledOpenChangesNothing()
+        Fresh.Start()
+        Using answers As New Dialogs(""), menu As New Form1()
+            menu.Show()
+            menu.MenuItem4.PerformClick()                                       ' 開く → キャンセル
+            Assert.Equal(999, NEWF)
+        End Using
+        Dim first = Project("A.LIR"), second = Project("B.LIR")
+        Using answers As New Dialogs(first, second), menu As New Form1()
+            menu.Show()
+            menu.MenuItem2.PerformClick()                                       ' 新規作成
+            Assert.Equal("ライナープレートの設計 (A)", menu.Text)
+            menu.MenuItem7.PerformClick()                                       ' 名前を付けて保存
+            Assert.Equal("ライナープレートの設計 (B)", menu.Text)
+        End Using
+        Fresh.Store(803, 30.0)
+        Using answers As New Dialogs(), menu As New Form1()
+            menu.Show()
+            menu.MenuItem6.PerformClick()                                       ' 上書き保存
+        End Using
+        Assert.Equal({0.0, 30.0}, {Fresh.Stored(803, first), Fresh.Stored(803, second)})
+    End Sub
+
+    <Fact>
     Public Sub ScreensAskForAProjectFirst()
         Fresh.Start()
         Using answers As New Dialogs(), menu As New Form1()
