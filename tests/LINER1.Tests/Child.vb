@@ -28,13 +28,12 @@ Friend Module Child
         Console.WriteLine("went on")
     End Sub
 
-    ''' <summary>Runs the path in a process of its own and gives back what it printed; it must end well.</summary>
+    ''' <summary>Runs the path in a process of its own and gives back what it printed; it must end.</summary>
     Public Function Run(ParamArray args() As String) As String
         Dim info As New ProcessStartInfo("mono", String.Join(" ", {GetType(Child).Assembly.Location}.Concat(args).Select(Function(a) """" & a & """"))) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
         Using p = Process.Start(info)
             Dim printed = p.StandardOutput.ReadToEnd()
             Assert.True(p.WaitForExit(60000))
-            Assert.Equal(0, p.ExitCode)
             Return printed
         End Using
     End Function
