@@ -501,16 +501,9 @@ Public Class Form1
                 filenum = FreeFile() 'ファイル番号の取得
                 filename = OpenFileDialog1.FileName
                 MsgBox("OPEN コピー元" + filename + vbLf + "コピー先" + savefile)
-                FilenameDir1 = System.IO.Path.GetFileName(filename)
+                Named()
 
                 MsgBox("開くファイル名" + FilenameDir1)
-
-                ' TrimEnd drops any run of trailing '.', 'L', 'I', 'R' characters, so "PIT1.LIR"
-                ' gives "PIT1" for the title bar and record 2900.
-                FilenameDir2 = FilenameDir1.TrimEnd(".", "L", "I", "R")
-                FilenameDir = FilenameDir2.TrimEnd(" ")
-
-                Me.Text = "ライナープレートの設計" & " (" & FilenameDir & ")"
 
                 ' The name records are written into the chosen project file itself, not the
                 ' working copy. The reads that follow therefore return the names just written.
@@ -1152,11 +1145,15 @@ Last:
     End Sub
 
     ''' <summary>
-    ''' The chosen project file's name goes into the title and the name variables, as Open sets them.
+    ''' The chosen project file's name goes into the name variables and the title (Open, New, Save As).
     ''' </summary>
     Private Sub Named()
         FilenameDir1 = System.IO.Path.GetFileName(filename)
-        FilenameDir = FilenameDir1.TrimEnd(".", "L", "I", "R").TrimEnd(" ")
+        ' TrimEnd drops any run of trailing '.', 'L', 'I', 'R' characters, so "PIT1.LIR"
+        ' gives "PIT1" for the title bar and record 2900.
+        FilenameDir2 = FilenameDir1.TrimEnd(".", "L", "I", "R")
+        FilenameDir = FilenameDir2.TrimEnd(" ")
+
         Me.Text = "ライナープレートの設計" & " (" & FilenameDir & ")"
     End Sub
     '2003.2.10
