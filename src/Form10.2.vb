@@ -366,7 +366,7 @@ Partial Public Class Form10
         For J1 = 30 To 36 Step 2
             ' Likewise, the bottom segment gets 0 at its lower end, and its share is put in the
             ' row-11 value used by level I3.
-            SIHO(11, J1) = TATE(11) / 2 * (SIHO(11, J2) + 2 * SIHO(I3, J2))
+            SIHO(11, J1) = TATE(11) / 2 * (SIHO(11, J2) + SIHO(I3, J2))
             SIHO(11, J1 + 1) = 0
             J2 = J2 + 1
         Next
@@ -674,7 +674,7 @@ Partial Public Class Form10
                     SIHO(I, 68) = {RN(0), RN(1)}.Max()
                     SIHO(I, 61) = SIHO(I, 68) + D(42)
                     RN(4) = RN(0) * D(28) - SIHO(I, 40) * D(28)
-                    RN(5) = RN(0) * 2 * D(28) - -SIHO(I, 40) * D(28) - SIHO(I, 43) * D(28)
+                    RN(5) = RN(0) * 2 * D(28) - SIHO(I, 40) * 2 * D(28) - SIHO(I, 43) * D(28)
                     If RN(4) > RN(5) Then
                         SIHO(I, 64) = D(28)
                         SIHO(I, 65) = RN(4)
