@@ -134,15 +134,18 @@ Partial Public Class Form10
     ''' </summary>
     Private Sub HANRYOKU()
 
+        Dim J3Start = J3
+
         For I = 0 To I3
+            J3 = J3Start
             For J1 = J4 To J2 Step 3
 
                 SIHO(I, J1) = SIHO(I, J3)
                 SIHO(I, J1 + 1) = SIHO(I, J3 + 1)
                 SIHO(I, J1 + 2) = SIHO(I, J3 + 2)
 
-                ' J3 is not restored between rows, so every row continues from where the previous
-                ' row stopped.
+                ' J3 is restored at the start of each row, so every row starts from the same
+                ' column.
                 J3 = J3 - 3
 
             Next
@@ -161,9 +164,13 @@ Partial Public Class Form10
         ' are 3 and 6.
         SIHO(I, 8) = TATE(I) / 6 * (SIHO(I + 1, 7) + 2 * SIHO(I, 7))
         SIHO(I, 9) = TATE(I) / 6 * (2 * SIHO(I + 1, 7) + SIHO(I, 7))
-        ' This is the position of the largest moment. Equal end loads give 0/0, which is NaN. For
+        ' This is the position of the largest moment. Equal end loads put it at mid-span. For
         ' loads 0 and 6 on span 3 it is 1.268, where the moment is 3.464.
-        SIHO(I, 10) = (SIHO(I + 1, 7) - Math.Sqrt((Math.Pow(SIHO(I + 1, 7), 2) + SIHO(I, 7) * SIHO(I + 1, 7) + Math.Pow(SIHO(I, 7), 2)) / 3)) * TATE(I) / (SIHO(I + 1, 7) - SIHO(I, 7))
+        If SIHO(I + 1, 7) = SIHO(I, 7) Then
+            SIHO(I, 10) = TATE(I) / 2
+        Else
+            SIHO(I, 10) = (SIHO(I + 1, 7) - Math.Sqrt((Math.Pow(SIHO(I + 1, 7), 2) + SIHO(I, 7) * SIHO(I + 1, 7) + Math.Pow(SIHO(I, 7), 2)) / 3)) * TATE(I) / (SIHO(I + 1, 7) - SIHO(I, 7))
+        End If
         SIHO(I, 11) = TATE(I) / 6 * (2 * SIHO(I + 1, 7) + SIHO(I, 7)) * SIHO(I, 10) - SIHO(I + 1, 7) * (Math.Pow(SIHO(I, 10), 2)) / 2 + (SIHO(I + 1, 7) - SIHO(I, 7)) * Math.Pow(SIHO(I, 10), 3) / (6 * TATE(I))
         ' Multiplying by 1,000,000 scales the moment to the units of section modulus SX(J,3) to
         ' give bending stress.
