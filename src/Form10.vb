@@ -187,6 +187,7 @@ Partial Public Class Form10
         If intHookProcHandle <> 0 Then
             Msg = MsgBox("計算終了ＯＫ", MsgBoxStyle.YesNo)
         End If
+        GC.KeepAlive(CBTProcPtr)
         If Msg <> MsgBoxResult.No Then
             Me.Visible = False
             Me.DialogResult = DialogResult.OK
