@@ -139,7 +139,7 @@ Public Class Form2
         RadioButton1.Checked = False : RadioButton2.Checked = False : RadioButton3.Checked = False
         RadioButton5.Checked = False : RadioButton6.Checked = False : RadioButton8.Checked = False
         RadioButton9.Checked = False : RadioButton4.Checked = False
-        RadioButton9.Checked = False
+        RadioButton7.Checked = False
         NEW2 = 999
     End Sub
 
