@@ -73,6 +73,10 @@ Partial Public Class Form5
             Msg = MsgBox("断面数は0以上です", MsgBoxStyle.Exclamation, Title:="断面数の入力ミス")
             Exit Sub
         End If
+        If D(10) > 10 Then
+            Msg = MsgBox("断面数は10以下です", MsgBoxStyle.Exclamation, Title:="断面数の入力ミス")
+            Exit Sub
+        End If
         I3 = D(10) - 1
         I5 = D(10)
         For I = 1 To I5
@@ -156,7 +160,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(0, 7) = TextBox23.Text
+                            H(0, 7) = If(IsNumeric(TextBox23.Text), TextBox23.Text, "0")
                             If H(0, 7) <= 0 Then
                                 Msg = MsgBox("第1断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -167,7 +171,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第1断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(0, 8) = TextBox24.Text
+                            H(0, 8) = If(IsNumeric(TextBox24.Text), TextBox24.Text, "0")
                             If H(0, 8) <= 0 Then
                                 Msg = MsgBox("第1断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -242,7 +246,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(1, 7) = TextBox27.Text
+                            H(1, 7) = If(IsNumeric(TextBox27.Text), TextBox27.Text, "0")
                             If H(1, 7) <= 0 Then
                                 Msg = MsgBox("第2断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -251,7 +255,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第2断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(1, 8) = TextBox28.Text
+                            H(1, 8) = If(IsNumeric(TextBox28.Text), TextBox28.Text, "0")
                             If H(1, 8) <= 0 Then
                                 Msg = MsgBox("第2断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -325,7 +329,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(2, 7) = TextBox31.Text
+                            H(2, 7) = If(IsNumeric(TextBox31.Text), TextBox31.Text, "0")
                             If H(2, 7) <= 0 Then
                                 Msg = MsgBox("第3断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -334,7 +338,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第3断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(2, 8) = TextBox32.Text
+                            H(2, 8) = If(IsNumeric(TextBox32.Text), TextBox32.Text, "0")
                             If H(2, 8) <= 0 Then
                                 Msg = MsgBox("第3断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -407,7 +411,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(3, 7) = TextBox35.Text
+                            H(3, 7) = If(IsNumeric(TextBox35.Text), TextBox35.Text, "0")
                             If H(3, 7) <= 0 Then
                                 Msg = MsgBox("第4断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -416,7 +420,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第4断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(3, 8) = TextBox36.Text
+                            H(3, 8) = If(IsNumeric(TextBox36.Text), TextBox36.Text, "0")
                             If H(3, 8) <= 0 Then
                                 Msg = MsgBox("第4断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -490,7 +494,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(4, 7) = TextBox39.Text
+                            H(4, 7) = If(IsNumeric(TextBox39.Text), TextBox39.Text, "0")
                             If H(4, 7) <= 0 Then
                                 Msg = MsgBox("第5断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -499,7 +503,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第5断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(4, 8) = TextBox40.Text
+                            H(4, 8) = If(IsNumeric(TextBox40.Text), TextBox40.Text, "0")
                             If H(4, 8) <= 0 Then
                                 Msg = MsgBox("第5断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -573,7 +577,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(5, 7) = TextBox43.Text
+                            H(5, 7) = If(IsNumeric(TextBox43.Text), TextBox43.Text, "0")
                             If H(5, 7) <= 0 Then
                                 Msg = MsgBox("第6断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -582,7 +586,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第6断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(5, 8) = TextBox44.Text
+                            H(5, 8) = If(IsNumeric(TextBox44.Text), TextBox44.Text, "0")
                             If H(5, 8) <= 0 Then
                                 Msg = MsgBox("第6断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -656,7 +660,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(6, 7) = TextBox47.Text
+                            H(6, 7) = If(IsNumeric(TextBox47.Text), TextBox47.Text, "0")
                             If H(6, 7) <= 0 Then
                                 Msg = MsgBox("第7断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -665,7 +669,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第7断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(6, 8) = TextBox48.Text
+                            H(6, 8) = If(IsNumeric(TextBox48.Text), TextBox48.Text, "0")
                             If H(6, 8) <= 0 Then
                                 Msg = MsgBox("第7断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -739,7 +743,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(7, 7) = TextBox51.Text
+                            H(7, 7) = If(IsNumeric(TextBox51.Text), TextBox51.Text, "0")
                             If H(7, 7) <= 0 Then
                                 Msg = MsgBox("第8断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -748,7 +752,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第8断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(7, 8) = TextBox52.Text
+                            H(7, 8) = If(IsNumeric(TextBox52.Text), TextBox52.Text, "0")
                             If H(7, 8) <= 0 Then
                                 Msg = MsgBox("第8断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -822,7 +826,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(8, 7) = TextBox55.Text
+                            H(8, 7) = If(IsNumeric(TextBox55.Text), TextBox55.Text, "0")
                             If H(8, 7) <= 0 Then
                                 Msg = MsgBox("第9断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -831,7 +835,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第9断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(8, 8) = TextBox56.Text
+                            H(8, 8) = If(IsNumeric(TextBox56.Text), TextBox56.Text, "0")
                             If H(8, 8) <= 0 Then
                                 Msg = MsgBox("第9断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -905,7 +909,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("長辺継手位置が短辺長を超えています", Title:="長辺継手位置入力ミス")
                                 Exit Sub
                             End If
-                            H(9, 7) = TextBox59.Text
+                            H(9, 7) = If(IsNumeric(TextBox59.Text), TextBox59.Text, "0")
                             If H(9, 7) <= 0 Then
                                 Msg = MsgBox("第10断面の継手板厚は0以上です", Title:="継手板厚入力ミス")
                                 Exit Sub
@@ -914,7 +918,7 @@ Partial Public Class Form5
                                 Msg = MsgBox("第10断面の継手板厚が100mmを超えています", Title:="継手板厚入力ミス")
                                 Exit Sub
                             End If
-                            H(9, 8) = TextBox60.Text
+                            H(9, 8) = If(IsNumeric(TextBox60.Text), TextBox60.Text, "0")
                             If H(9, 8) <= 0 Then
                                 Msg = MsgBox("第10断面の継手ボルト本数は0以上です", Title:="継手ボルト本数入力ミス")
                                 Exit Sub
@@ -927,6 +931,16 @@ Partial Public Class Form5
                     End If
             End Select
         Next I
+        For I = 0 To I3
+            If H(I, 1) < 0 Then
+                MsgBox("第" & (I + 1) & "断面の部材を選定してください", Title:="部材選定の入力ミス")
+                Exit Sub
+            End If
+            If H(I, 2) = 1 And H(I, 3) < 0 Then
+                MsgBox("第" & (I + 1) & "断面の補強リングを選定してください", Title:="補強リング選定の入力ミス")
+                Exit Sub
+            End If
+        Next I
         Dim lRet As IntPtr
         Dim lBtnDefault As Integer
         ' A CBT hook limited to the current thread is installed just before the message box, so
@@ -935,10 +949,12 @@ Partial Public Class Form5
         ' non-zero.
         lRet = GetWindowLong(Me.Handle, -6)
         lBtnDefault = GetCurrentThreadId()
-        intHookProcHandle = SetWindowsHookEx(WH_CBT, New tagCBTProc(AddressOf CBTProc), lRet, lBtnDefault)
+        Dim cbtHookProc As New tagCBTProc(AddressOf CBTProc)
+        intHookProcHandle = SetWindowsHookEx(WH_CBT, cbtHookProc, lRet, lBtnDefault)
         If intHookProcHandle Then
             Msg = MsgBox("入力終了ＯＫ", MsgBoxStyle.YesNo)
         End If
+        GC.KeepAlive(cbtHookProc)
 
 
         ' MsgBox returns 7 for No. On No the text boxes are reset and nothing is computed or
