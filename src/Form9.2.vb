@@ -8,6 +8,7 @@ Partial Public Class Form9
 
 #Region "Win32 API関連宣言"
     Private intHookProcHandle As Integer
+    Private hookProcDelegate As tagCBTProc
 
     Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As IntPtr
 
@@ -169,7 +170,8 @@ Partial Public Class Form9
 
         ' 5 is WH_CBT; the hook is set on this thread before MsgBox so CBTProc sees the box being
         ' created.
-        intHookProcHandle = SetWindowsHookEx(5, AddressOf CBTProc, hWnd, intThreadId)
+        hookProcDelegate = AddressOf CBTProc
+        intHookProcHandle = SetWindowsHookEx(5, hookProcDelegate, hWnd, intThreadId)
 
         If intHookProcHandle Then
             Msg = MsgBox("計算終了ＯＫ", MsgBoxStyle.YesNo)
