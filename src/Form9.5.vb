@@ -184,17 +184,15 @@ Partial Public Class Form9
                         End If
                         TextBox87.Text = Format(T1, "###,##0.0")
                         TextBox88.Text = Format(T2, "###,##0.0")
-                        ' This section flags T1 only when its absolute value exceeds D(31) *
-                        ' D(14). A negative T1 therefore stays black unless its size is beyond the
-                        ' limit. For example, with a limit of 300, -50 is black and -310 is red.
-                        ' The other sections turn any negative T1 red.
-                        If Math.Abs(T1) > (D(31) * D(14)) Then
+                        ' As in the other sections, T1 turns red above D(31) * D(14) or below 0.
+                        ' For example, with a limit of 300, both -50 and 310 are red.
+                        If T1 > D(31) * D(14) Or T1 < 0 Then
                             TextBox87.ForeColor = Color.Red
                         Else
                             TextBox87.ForeColor = Color.Black
                         End If
-                        ' T2 follows the same absolute-value rule against D(36) * D(14).
-                        If Math.Abs(T2) > (D(36) * D(14)) Then
+                        ' T2 follows the same rule against D(36) * D(14).
+                        If T2 > D(36) * D(14) Or T2 < 0 Then
                             TextBox88.ForeColor = Color.Red
                         Else
                             TextBox88.ForeColor = Color.Black
