@@ -79,8 +79,8 @@ Partial Public Class Form9
                     Else
                         ' This branch sets no ForeColor, so the dash takes whatever colour the box
                         ' last had.
-                        TextBox187.SelectedText = "  ―"
-                        TextBox191.SelectedText = "　―"
+                        TextBox187.Text = "  ―"
+                        TextBox191.Text = "　―"
                     End If
 
 
@@ -125,8 +125,8 @@ Partial Public Class Form9
                             TextBox202.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox198.SelectedText = "  ―"
-                        TextBox202.SelectedText = "　―"
+                        TextBox198.Text = "  ―"
+                        TextBox202.Text = "　―"
                     End If
 
 
@@ -171,8 +171,8 @@ Partial Public Class Form9
                             TextBox213.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox209.SelectedText = "  ―"
-                        TextBox213.SelectedText = "　―"
+                        TextBox209.Text = "  ―"
+                        TextBox213.Text = "　―"
                     End If
 
 
@@ -217,8 +217,8 @@ Partial Public Class Form9
                             TextBox224.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox220.SelectedText = "  ―"
-                        TextBox224.SelectedText = "　―"
+                        TextBox220.Text = "  ―"
+                        TextBox224.Text = "　―"
                     End If
 
 
@@ -263,8 +263,8 @@ Partial Public Class Form9
                             TextBox235.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox231.SelectedText = "  ―"
-                        TextBox235.SelectedText = "　―"
+                        TextBox231.Text = "  ―"
+                        TextBox235.Text = "　―"
                     End If
 
 
@@ -309,8 +309,8 @@ Partial Public Class Form9
                             TextBox246.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox242.SelectedText = "  ―"
-                        TextBox246.SelectedText = "　―"
+                        TextBox242.Text = "  ―"
+                        TextBox246.Text = "　―"
                     End If
 
 
@@ -355,8 +355,8 @@ Partial Public Class Form9
                             TextBox257.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox253.SelectedText = "  ―"
-                        TextBox257.SelectedText = "　―"
+                        TextBox253.Text = "  ―"
+                        TextBox257.Text = "　―"
                     End If
 
 
@@ -401,8 +401,8 @@ Partial Public Class Form9
                             TextBox268.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox264.SelectedText = "  ―"
-                        TextBox268.SelectedText = "　―"
+                        TextBox264.Text = "  ―"
+                        TextBox268.Text = "　―"
                     End If
 
 
@@ -447,8 +447,8 @@ Partial Public Class Form9
                             TextBox279.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox275.SelectedText = "  ―"
-                        TextBox279.SelectedText = "　―"
+                        TextBox275.Text = "  ―"
+                        TextBox279.Text = "　―"
                     End If
 
 
@@ -494,8 +494,8 @@ Partial Public Class Form9
                             TextBox290.ForeColor = Color.Black
                         End If
                     Else
-                        TextBox286.SelectedText = "  ―"
-                        TextBox290.SelectedText = "　―"
+                        TextBox286.Text = "  ―"
+                        TextBox290.Text = "　―"
                     End If
             End Select
         Next
