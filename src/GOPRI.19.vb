@@ -134,9 +134,9 @@ Partial Public Class GOPRI
 
                 Y5 = Y5 + 88
                 If D(0) = 1 Then
-                    .DrawString("   1)-2　曲げモーメントに対する配分比率", FONTAP, Brushes.Black, TABSET(3), Y5 + 32)
+                    .DrawString("   1)-2　曲げモーメントに対する配分比率", FONTAP, Brushes.Black, TABSET(4), Y5 + 32)
                 Else
-                    .DrawString("   1)-2  曲げモーメントに対する配分比率", FONTAP, Brushes.Black, TABSET(3), Y5 + 32)
+                    .DrawString("   1)-2  曲げモーメントに対する配分比率", FONTAP, Brushes.Black, TABSET(4), Y5 + 32)
                 End If
 
                 Y5 = Y5 + 32 + 32
