@@ -100,7 +100,7 @@ Partial Public Class GOPRI
             Else
                 .DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 80))
                 DAT4 = "σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σLa ／ 140 ) × " + PR(17)
-                DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" + DAT2 + "／" + DAT1 + ")^2 } × ( " + PR(25) + "／140) × " + PR(17)
+                DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" + DAT2 + "／" + DAT1 + ")^2 ] } × ( " + PR(25) + "／140) × " + PR(17)
                 LINE3 = CInt(.MeasureString("σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width)
                 LINE4 = CInt(.MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " + DAT2 + " ／　" + DAT1 + " ) ", FONTAP).Width)
             End If
