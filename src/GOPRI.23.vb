@@ -88,7 +88,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σHa ／ 140 ) × " + PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" + DAT2 + "／" + DAT1 + " )^2 } × (" + _
+                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" + DAT2 + "／" + DAT1 + " )^2 ] } × (" + _
                            PR(26) + "／140) × " + PR(17)
                     LINE3 = CInt(.MeasureString("σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width)
                     LINE4 = CInt(.MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " + DAT2 + " ／　" + DAT1 + " ) ", FONTAP).Width)
@@ -106,7 +106,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 79 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5) + LINE11, Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)^2 ] } × ( σHa ／ 185 ) × " + PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" + DAT2 + "／" + DAT1 + ")^2 } × (" + _
+                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" + DAT2 + "／" + DAT1 + ")^2 ] } × (" + _
                            PR(26) + "／185 )× " + PR(17)
                     LINE3 = CInt(.MeasureString("σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)", FONTAP).Width)
                     LINE4 = CInt(.MeasureString("＝ { 1200000 ／ [ 5000 ＋ ( " + DAT2 + " ／　" + DAT1 + " ) ", FONTAP).Width)
@@ -288,7 +288,7 @@ Partial Public Class GOPRI
             End If
 
             LINE7 = CInt(.MeasureString(DAT2, FONTAP).Width)
-            LINE8 = CInt(.MeasureString(" 5 × " + PR(J8) + "×" + DAT6 + " × " + DAT1, FONTAP).Width)
+            LINE8 = CInt(.MeasureString(DAT3, FONTAP).Width)
             LINE9 = CInt(.MeasureString("δH ", FONTAP).Width)
             LINE10 = CInt(.MeasureString(DAT4, FONTAP).Width)
             LINE11 = CInt(.MeasureString(" 384 × " + PR(23) + " × ( " + PR(J10) + " ／ " + PR(J7) + " ) ", FONTAP).Width)
