@@ -174,7 +174,7 @@ Partial Public Class GOPRI
             .DrawString("：継手部曲げモーメント　(kN・m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 80)      'Mbi
 
             .DrawString("Ｈ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 100, stringFormat02)                 'H
-            .DrawString("補強リング部材高　(m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 100)              'H
+            .DrawString("：補強リング部材高　(m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 100)              'H
 
             '***************************************************************************************************
             '３）補強リング継手
@@ -236,7 +236,7 @@ Partial Public Class GOPRI
             .DrawString("：ボルト孔径 (mm)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 60)
 
             .DrawString("Ｚp ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 80, stringFormat02)
-            .DrawString("：継手部継手板断面係数（穴あき控除） (mm^3)", FONTAP, Brushes.Black, TABSET(5) + 60, Y5 + 80)
+            .DrawString("：継手部継手板断面係数（穴あき控除） (mm^3)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 80)
             LINE11 = .MeasureString("：継手部継手板断面係数（穴あき控除） (mm  )", FONTAP).Width
 
             .DrawString("Ｈ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 100, stringFormat02)
