@@ -98,7 +98,7 @@ Partial Public Class GOPRI
 
                     .DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σHa ／ 140 ) × " & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )^2 } × ( " & PR(26) & " ／ 140 ) × " & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )^2 ] } × ( " & PR(26) & " ／ 140 ) × " & PR(17)
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
                     LINE4 = .MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
                 End If
@@ -117,7 +117,7 @@ Partial Public Class GOPRI
 
                     .DrawString(" 79 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)^2 ] } × ( σHa ／ 185 ) × " & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT2 & "／" & DAT1 & ")^2 } × (" & PR(26) & "／185) ×" & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT2 & "／" & DAT1 & ")^2 ] } × (" & PR(26) & "／185) ×" & PR(17)
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)", FONTAP).Width
                     LINE4 = .MeasureString("＝ { 1200000 ／ [ 5000 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
 
@@ -318,7 +318,7 @@ Partial Public Class GOPRI
             End If
 
             LINE7 = .MeasureString(DAT2, FONTAP).Width
-            LINE8 = .MeasureString(" 5 × " & PR(J8) & "×" & DAT6 & " × " & DAT1, FONTAP).Width
+            LINE8 = .MeasureString(DAT3, FONTAP).Width
             LINE9 = .MeasureString("δH ", FONTAP).Width
             LINE10 = .MeasureString(DAT4, FONTAP).Width
             LINE11 = .MeasureString(" 384 × " & PR(23) & " × ( " & PR(J10) & " ／ " & PR(J7) & " ) ", FONTAP).Width
