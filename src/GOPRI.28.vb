@@ -159,7 +159,7 @@ Partial Public Class GOPRI
             .DrawString("：継手部曲げモーメント　(kN・m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 80)
 
             .DrawString("Ｈ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 100, stringFormat02)         ' = " H  "
-            .DrawString("補強リング部材高　(m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 100)
+            .DrawString("：補強リング部材高　(m)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 100)
 
             Y5 += 132
             .DrawString("   3)-2　継手板の断面係数", FONTAP, Brushes.Black, TABSET(3), Y5)
@@ -200,7 +200,7 @@ Partial Public Class GOPRI
             .DrawString(" Ｚp ＝ 2×{(Ｂ－2×d)×ｔ^3 ／12 ＋ (Ｂ－2×d)×ｔ×(Ｈ／2＋ｔ／2)^2 }／(Ｈ／2＋ｔ)", FONTAP, Brushes.Black, TABSET(5), Y5 + 72)
             .DrawString(DAT3, FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 96)
             .DrawString(DAT4, FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 120)
-            .DrawString("＝ " & PR(J12 + 2) & " /mm^3", FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 144)
+            .DrawString("＝ " & PR(J12 + 2) & " mm^3", FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 144)
 
             Y5 += 166
             .DrawString("ここに、", FONTAP, Brushes.Black, TABSET(5) - 16, Y5)
@@ -219,7 +219,7 @@ Partial Public Class GOPRI
             .DrawString("：ボルト孔径 (mm)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 60)
 
             .DrawString("Ｚp ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 80, stringFormat02)
-            .DrawString("：継手部継手板断面係数（穴あき控除） (mm^3)", FONTAP, Brushes.Black, TABSET(5) + 60, Y5 + 80)
+            .DrawString("：継手部継手板断面係数（穴あき控除） (mm^3)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 80)
 
             LINE11 = .MeasureString("：継手部継手板断面係数（穴あき控除） (mm  )", FONTAP).Width()
 
