@@ -216,9 +216,11 @@ Partial Public Class GOPRI
                             PrintDocument8.DefaultPageSettings = PPrintSetting
                         Next
                         ' If every section is short, the second loop would have nothing to do. The
-                        ' method returns here, so PageSet and Me.Show are not reached on this
-                        ' path.
+                        ' preview is refreshed with PageSet and Me.Show, and the method returns
+                        ' here.
                         If D(10) = F9A Then
+                            PageSet()
+                            Me.Show()
                             Exit Sub
                         End If
                         ' The remaining sections also get PrintDocument7. If D(10) is below F9A,
@@ -302,8 +304,10 @@ Partial Public Class GOPRI
                             PrintDocument25.DefaultPageSettings = PPrintSetting
                         Next
                         ' Same early return as in mode 1. When D(10) = F9A, PageSet and Me.Show
-                        ' are skipped.
+                        ' run before the return.
                         If D(10) = F9A Then
+                            PageSet()
+                            Me.Show()
                             Exit Sub
                         End If
                         ' The remaining mode 2 sections use the full fourteen-document set.
@@ -405,8 +409,10 @@ Partial Public Class GOPRI
                             PrintDocument32.DefaultPageSettings = PPrintSetting
                         Next
                         ' Same early return as in the other modes. When D(10) = F9A, the preview
-                        ' is not refreshed.
+                        ' is refreshed before the return.
                         If D(10) = F9A Then
+                            PageSet()
+                            Me.Show()
                             Exit Sub
                         End If
                         ' The remaining mode 3 sections add PrintDocument7 and PrintDocument21
