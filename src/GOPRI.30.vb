@@ -80,7 +80,7 @@ Partial Public Class GOPRI
             Else
                 ODP.DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                 DAT4 = "σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σLa ／ 140 ) × " & PR(17)
-                DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT2 & "／" & DAT1 & ") ^2 } × (" & PR(25) & "／140) ×" & PR(17)
+                DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT2 & "／" & DAT1 & ") ^2 ] } × (" & PR(25) & "／140) ×" & PR(17)
                 LINE3 = ODP.MeasureString("σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
                 LINE4 = ODP.MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
             End If
@@ -234,8 +234,8 @@ Partial Public Class GOPRI
 
             LINE1 = ODP.MeasureString(" ＡL・σLNa  ", FONTAP).Width
             LINE2 = ODP.MeasureString(" ＺL・σLMa  ", FONTAP).Width
-            LINE3 = ODP.MeasureString(" ＮB-C ", FONTAP).Width
-            LINE4 = ODP.MeasureString(" ＮB-C　＋　", FONTAP).Width
+            LINE3 = Math.Max(LINE1, LINE2)
+            LINE4 = LINE3 + ODP.MeasureString("　＋　", FONTAP).Width
 
             DAT6 = Format(1000, "0.0e+00")
             DAT7 = Format(1000 * 1000, "0.0e+00")
