@@ -77,7 +77,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σHa ／ 140 ) ×" & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT2 & "／" & DAT1 & ")^2 } × (" & PR(26) & "／140) ×" & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT2 & "／" & DAT1 & ")^2 ] } × (" & PR(26) & "／140) ×" & PR(17)
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
                     LINE4 = .MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
                 End If
@@ -85,7 +85,7 @@ Partial Public Class GOPRI
                 If RCX1 <= 16 Then
                     .DrawString(" l/r ≦ 16", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ 185 × ( σHa ／ 185 ) × " & PR(17)
-                    DAT5 = "＝ 185 × ( " & PR(25) & " ／ 185) × " & PR(17)
+                    DAT5 = "＝ 185 × ( " & PR(26) & " ／ 185) × " & PR(17)
                 ElseIf RCX1 <= 79 Then
                     .DrawString("  16 ＜ l/r ≦ 79", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 185 － 1.2 × (l/r - 16) } × (σHa ／ 185) ×" & PR(17)
@@ -93,7 +93,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 79 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 80)
                     DAT4 = "σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)^2 ] } × ( σHa ／ 185 ) × " & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT2 & "／" & DAT1 & ")^2 } × (" & PR(26) & "／185) ×" & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT2 & "／" & DAT1 & ")^2 ] } × (" & PR(26) & "／185) ×" & PR(17)
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)", FONTAP).Width
                     LINE4 = .MeasureString("＝ { 1200000 ／ [ 5000 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
                 End If
