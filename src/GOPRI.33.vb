@@ -74,7 +74,7 @@ Partial Public Class GOPRI
                     Y5 = Y5 + 48
                 Case 6, 7
                     DAT4 = Format(-MN(I, 26), "(###,##0.000)")
-                    .DrawString("Ｍ1,2 ＝ 4／λ×φ3＋2／λ×φ2＋C3,2", FONTAP, Brushes.Black, TABSET(5), Y5)
+                    .DrawString("Ｍ3,2 ＝ 4／λ×φ3＋2／λ×φ2＋C3,2", FONTAP, Brushes.Black, TABSET(5), Y5)
 
                     .DrawString("＝ 4／" & PR(31) & "×" & PR(J14 + 2) & "＋2／" & PR(31) & "×" & PR(J14 + 1) & "＋(" & DAT4 & ")＝" & PR(J9 + 4) & " kN・m/m　", FONTAP, Brushes.Black, TABSET(5) + LINE8, Y5 + 24)
                     Y5 = Y5 + 48
@@ -133,7 +133,7 @@ Partial Public Class GOPRI
                 Case 3
                     .DrawString("Ｍx ＝ Q1,2×Ⅹ1－Ph×Ⅹ1^2／2＋M1,2", FONTAP, Brushes.Black, TABSET(5), Y5)
 
-                    .DrawString("＝ " & PR(J12 + 1) & "×" & PR(J10) & "＋" & PR(J8) & "×" & PR(J10) & "^2／2＋(" & PR(J9) & ")＝" & PR(J9 + 7) & " kN・m/m　", FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 24)
+                    .DrawString("＝ " & PR(J12 + 1) & "×" & PR(J10) & "－" & PR(J8) & "×" & PR(J10) & "^2／2＋(" & PR(J9) & ")＝" & PR(J9 + 7) & " kN・m/m　", FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 24)
                     Y5 = Y5 + 48
                     .DrawString("Ⅹ1 ＝ Q1,2／Ph ", FONTAP, Brushes.Black, TABSET(5), Y5)
 
@@ -149,7 +149,7 @@ Partial Public Class GOPRI
 
                     .DrawString("＝ " & PR(J12 + 1) & "／" & PR(J8) & "＝" & PR(J10) & " m　", FONTAP, Brushes.Black, TABSET(5) + LINE3, Y5 + 24)
                     Y5 = Y5 + 48
-                    .DrawString("Ｍm ＝ Ph×λ^2／＋M2,3", FONTAP, Brushes.Black, TABSET(5), Y5)
+                    .DrawString("Ｍm ＝ Ph×λ^2／8＋M2,3", FONTAP, Brushes.Black, TABSET(5), Y5)
 
                     .DrawString("＝ " & PR(J8) & "×" & PR(31) & "^2／8＋(" & PR(J9 + 3) & ")＝" & PR(J9 + 8) & " kN・m/m　", FONTAP, Brushes.Black, TABSET(5) + LINE1, Y5 + 24)
                     Y5 = Y5 + 48
