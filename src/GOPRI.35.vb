@@ -77,8 +77,8 @@ Partial Public Class GOPRI
 				DAT5 = "＝ { 140 － 0.82 × ( " & DAT2 & " ／　" & DAT1 & " － 18 ) } × ( " & PR(25) & " ／ 140 ) × " & PR(17)
 			Else
 				.DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
-				DAT4 = "σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)  ] } × ( σLa ／ 140 ) × " & PR(17)
-				DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )   } × ( " & PR(25) & " ／ 140 ) × " & PR(17)
+				DAT4 = "σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σLa ／ 140 ) × " & PR(17)
+				DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )^2 ] } × ( " & PR(25) & " ／ 140 ) × " & PR(17)
 				LINE3 = .MeasureString("σLNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
 				LINE4 = .MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
 			End If
@@ -156,10 +156,10 @@ Partial Public Class GOPRI
 				Y5 = Y5 + 44
 				.DrawString(DAT1, FONTAP, Brushes.Black, TABSET(5) + LINE5 / 2, Y5, stringFormat01)
 				.DrawLine(Pens.Black, TABSET(5) - 1, Y5 + 18, TABSET(5) + LINE5 + 2, Y5 + 18)
-				.DrawString(DAT3, FONTAP, Brushes.Black, TABSET(5) + LINE5 / 2, Y5 + 20)
+				.DrawString(DAT3, FONTAP, Brushes.Black, TABSET(5) + LINE5 / 2, Y5 + 20, stringFormat01)
 				.DrawString(" ＋ ", FONTAP, Brushes.Black, TABSET(5) + LINE5 + 2, Y5 + 10)
 				.DrawString(DAT2, FONTAP, Brushes.Black, TABSET(5) + LINE5 + LINE8 + 2 + LINE6 / 2, Y5, stringFormat01)
-				.DrawLine(Pens.Black, TABSET(5) + LINE5 + LINE8 - 0, Y5 + 18, TABSET(5) + LINE5 + LINE6 + 2, Y5 + 18)
+				.DrawLine(Pens.Black, TABSET(5) + LINE5 + LINE8 - 0, Y5 + 18, TABSET(5) + LINE5 + LINE8 + LINE6 + 2, Y5 + 18)
 				.DrawString(DAT4, FONTAP, Brushes.Black, TABSET(5) + LINE5 + LINE8 + 2 + LINE6 / 2, Y5 + 20, stringFormat01)
 
 				Y5 = Y5 + 44
