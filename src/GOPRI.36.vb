@@ -74,15 +74,15 @@ Partial Public Class GOPRI
 			If RCX2 <= 18 Then
 				g.DrawString(" l/r ≦ 18", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
 				DAT4 = "σHNa ＝ 140 × ( σHa ／ 140 ) × " & PR(17)
-				DAT5 = "＝ 140 × ( " & PR(25) & " ／ 140 ) × " & PR(17)
+				DAT5 = "＝ 140 × ( " & PR(26) & " ／ 140 ) × " & PR(17)
 			ElseIf RCX2 <= 92 Then
 				g.DrawString("  18 ＜ l/r ≦ 92", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
 				DAT4 = "σHNa ＝ { 140 － 0.82 × ( l/r － 18 ) } × ( σHa ／ 140 ) × " & PR(17)
 				DAT5 = "＝ { 140 － 0.82 × ( " & DAT2 & " ／　" & DAT1 & " － 18 ) } × ( " & PR(26) & " ／ 140 ) × " & PR(17)
 			Else
 				g.DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
-				DAT4 = "σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)  ] } × ( σHa ／ 140 ) × " & PR(17)
-				DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )   } × ( " & PR(26) & " ／ 140 ) × " & PR(17)
+				DAT4 = "σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σHa ／ 140 ) × " & PR(17)
+				DAT5 = "＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " )^2 ] } × ( " & PR(26) & " ／ 140 ) × " & PR(17)
 				LINE3 = g.MeasureString("σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
 				LINE4 = g.MeasureString("＝ { 1200000 ／ [ 6700 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
 			End If
@@ -90,15 +90,15 @@ Partial Public Class GOPRI
 			If RCX2 <= 16 Then
 				g.DrawString(" l/r ≦ 16", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
 				DAT4 = "σHNa ＝ 185 × ( σHa ／ 185 ) × " & PR(17)
-				DAT5 = "＝ 185 × ( " & PR(25) & " ／ 185) × " & PR(17)
+				DAT5 = "＝ 185 × ( " & PR(26) & " ／ 185) × " & PR(17)
 			ElseIf RCX2 <= 79 Then
 				g.DrawString("  16 ＜ l/r ≦ 79", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
 				DAT4 = "σHNa ＝ { 185 － 1.2 × ( l/r － 16 ) } × ( σHa ／ 185 ) × " & PR(17)
 				DAT5 = "＝ { 185 － 1.2 × ( " & DAT2 & " ／　" & DAT1 & " － 16 ) } × ( " & PR(26) & " ／ 185 ) × " & PR(17)
 			Else
 				g.DrawString("79 ＜ l/r ", FONTAP, Brushes.Black, CSng(TABSET(5)), CSng(Y5 + 0))
-				DAT4 = "σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)  ] } × ( σHa ／ 185 ) × " & PR(17)
-				DAT5 = "＝ { 1200000 ／ [ 5000 ＋ ( " & DAT2 & " ／　" & DAT1 & " )   } × ( " & PR(26) & " ／ 185 ) × " & PR(17)
+				DAT4 = "σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)^2 ] } × ( σHa ／ 185 ) × " & PR(17)
+				DAT5 = "＝ { 1200000 ／ [ 5000 ＋ ( " & DAT2 & " ／　" & DAT1 & " )^2 ] } × ( " & PR(26) & " ／ 185 ) × " & PR(17)
 				LINE3 = g.MeasureString("σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)", FONTAP).Width
 				LINE4 = g.MeasureString("＝ { 1200000 ／ [ 5000 ＋ ( " & DAT2 & " ／　" & DAT1 & " ) ", FONTAP).Width
 			End If
