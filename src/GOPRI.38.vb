@@ -92,6 +92,7 @@ Partial Public Class GOPRI
             If I = 0 Then
 
                 If TATE(10) = 0 Then
+                    Y5 = Y5 + 24
 
                     .DrawString("  1)　単純梁（第1断面～第2断面）", FONTAP, Brushes.Black, TABSET(3), Y5)
                     Y5 = Y5 + 24
@@ -188,6 +189,7 @@ Partial Public Class GOPRI
 
 
             ElseIf I = D(40) - 1 Then
+                If TATE(11) <> 0 Then
 
                 Y5 = Y5 + 24
                 .DrawString("  1)　片持ち梁（地表面～第1断面）", FONTAP, Brushes.Black, TABSET(3), Y5)
@@ -228,6 +230,7 @@ Partial Public Class GOPRI
                 .DrawString("Ｚ", FONTAP, Brushes.Black, TABSET(5) + 55, Y5 + 20, stringFormat02)
                 .DrawString("：断面係数  (mm^3)", FONTAP, Brushes.Black, TABSET(5) + 58, Y5 + 20)
                 Y5 = Y5 + 44
+                End If
             Else
 
                 Y5 = Y5 + 24
