@@ -77,7 +77,7 @@ Partial Public Class GOPRI
             ElseIf RCX1 <= 30 Then
                 .DrawString("  4.5 ＜ l/b ≦ 30", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                 DAT4 = "σsa ＝ { 140 － 2.4 × ( l/b － 4.5 ) } × ( σsa ／ 140 ) × " + PR(17)
-                DAT5 = "＝ { 140 － 2.42 × (" + DAT28 + "／" + PR(J12) + " - 4.5)} × ( " + PR(36) + "／140) × " + PR(17)
+                DAT5 = "＝ { 140 － 2.4 × (" + DAT28 + "／" + PR(J12) + " - 4.5)} × ( " + PR(36) + "／140) × " + PR(17)
             End If
             .DrawString(DAT4, FONTAP, Brushes.Black, TABSET(5), Y5 + 24)
             .DrawString(DAT5, FONTAP, Brushes.Black, TABSET(5) + LINE6, Y5 + 48)
