@@ -66,7 +66,7 @@ Partial Public Class GOPRI
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument5.DefaultPageSettings = PPrintSetting : PrintDocument6.DefaultPageSettings = PPrintSetting : PrintDocument8.DefaultPageSettings = PPrintSetting
 
                         Next SECNO
-                        If D(10) = F9A Then Exit Sub
+                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         ' This loop runs only when D(10) is greater than F9A. Those later sections
                         ' also receive PrintDocument7.
                         For SECNO = F9A + 1 To D(10)
@@ -94,6 +94,8 @@ Partial Public Class GOPRI
                             : PrintDocument12.DefaultPageSettings = PPrintSetting : PrintDocument14.DefaultPageSettings = PPrintSetting : PrintDocument15.DefaultPageSettings = PPrintSetting : PrintDocument24.DefaultPageSettings = PPrintSetting : PrintDocument26.DefaultPageSettings = PPrintSetting _
                             : PrintDocument27.DefaultPageSettings = PPrintSetting : PrintDocument28.DefaultPageSettings = PPrintSetting : PrintDocument25.DefaultPageSettings = PPrintSetting : PrintDocument29.DefaultPageSettings = PPrintSetting
                         Next SECNO
+                        PageSet()
+                        Me.Show()
 
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
@@ -127,7 +129,7 @@ Partial Public Class GOPRI
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument9.DefaultPageSettings = PPrintSetting : PrintDocument10.DefaultPageSettings = PPrintSetting : PrintDocument11.DefaultPageSettings = PPrintSetting : PrintDocument24.DefaultPageSettings = PPrintSetting _
                             : PrintDocument25.DefaultPageSettings = PPrintSetting
                         Next SECNO
-                        If D(10) = F9A Then Exit Sub
+                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         For SECNO = F9A + 1 To D(10)
                             SEC = SECNO - 1
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument9.DefaultPageSettings = PPrintSetting : PrintDocument10.DefaultPageSettings = PPrintSetting : PrintDocument7.DefaultPageSettings = PPrintSetting : PrintDocument11.DefaultPageSettings = PPrintSetting _
@@ -154,6 +156,8 @@ Partial Public Class GOPRI
                             PrintDocument16.DefaultPageSettings = PPrintSetting : PrintDocument17.DefaultPageSettings = PPrintSetting : PrintDocument19.DefaultPageSettings = PPrintSetting : PrintDocument20.DefaultPageSettings = PPrintSetting : PrintDocument21.DefaultPageSettings = PPrintSetting _
                                 : PrintDocument22.DefaultPageSettings = PPrintSetting : PrintDocument30.DefaultPageSettings = PPrintSetting : PrintDocument32.DefaultPageSettings = PPrintSetting
                         Next SECNO
+                        PageSet()
+                        Me.Show()
                     Catch ex As Exception
                         MessageBox.Show(ex.Message)
                     End Try
@@ -188,7 +192,7 @@ Partial Public Class GOPRI
      : PrintDocument30.DefaultPageSettings = PPrintSetting : PrintDocument32.DefaultPageSettings = PPrintSetting
 
                         Next SECNO
-                        If D(10) = F9A Then Exit Sub
+                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         For SECNO = F9A + 1 To D(10)
                             SEC = SECNO - 1
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument5.DefaultPageSettings = PPrintSetting : PrintDocument6.DefaultPageSettings = PPrintSetting : PrintDocument7.DefaultPageSettings = PPrintSetting : PrintDocument8.DefaultPageSettings = PPrintSetting
@@ -318,11 +322,11 @@ Partial Public Class GOPRI
             ColorPen.DashStyle = Drawing2D.DashStyle.Dot
             ' Columns are a fixed 20 units wide in the Graphics page unit.
             NYYB = 20
-            ' Format with "##0" rounds the column count to a whole number. For example, XXWIDTH
+            ' Int drops the fraction of the column count. For example, XXWIDTH
             ' 640 gives 32, so 33 lines are drawn and the last one falls on the right edge.
-            ' XXWIDTH 655 gives 32.75, which rounds to 33, so the last line lands at 660, five
-            ' units past the box.
-            NYYA = Format(XXWIDTH / NYYB, "##0")
+            ' XXWIDTH 655 gives 32.75, which becomes 32, so the last line lands at 640,
+            ' inside the box.
+            NYYA = Int(XXWIDTH / NYYB)
 
             ' VB evaluates the To bound once before the loop starts, so reusing NYYA as the
             ' counter works. After the loop NYYA holds the bound plus one.
@@ -331,7 +335,7 @@ Partial Public Class GOPRI
 
                 ' Each number is drawn just above the top edge, offset half a column right of its
                 ' line. The last label therefore lies past the last line.
-                .DrawString(NYYA, FONTST, Brushes.Black, NYYA * NYYB + XXTOP + NYYB / 2 - .MeasureString(NYYA, FONTST).Height / 2, YYTOP - .MeasureString(NYYA, FONTST).Height)
+                .DrawString(NYYA, FONTST, Brushes.Black, NYYA * NYYB + XXTOP + NYYB / 2 - .MeasureString(NYYA, FONTST).Width / 2, YYTOP - .MeasureString(NYYA, FONTST).Height)
 
             Next NYYA
 
@@ -342,13 +346,14 @@ Partial Public Class GOPRI
             ' For example, YYHEIGHT 900 with a height of 18 gives 50 rows and 51 lines. NXXB must
             ' round to at least 1. At 0 the division is not finite and cannot be converted to a
             ' row count.
-            NXXA = Format(YYHEIGHT / NXXB, "##0")
+            NXXA = Int(YYHEIGHT / NXXB)
             For NXXA = 0 To NXXA
                 .DrawLine(ColorPen, XXTOP, NXXA * NXXB + YYTOP, XXTOP + XXWIDTH, NXXA * NXXB + YYTOP)
                 ' Row numbers are right-aligned against the left edge of the box and centred
                 ' vertically in the row below their line.
                 .DrawString(NXXA, FONTST, Brushes.Black, XXTOP - .MeasureString(NXXA, FONTST).Width, NXXA * NXXB + YYTOP + NXXB / 2 - .MeasureString(NXXA, FONTST).Height / 2)
             Next NXXA
+            ColorPen.Dispose()
         End With
     End Sub
 End Class
