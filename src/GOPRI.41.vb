@@ -51,7 +51,7 @@ Partial Public Class GOPRI
             TABLEX(4) = TABLEX(3) + 88
             TABLEX(5) = TABLEX(4) + 88
             TABLEX(6) = TABLEX(5) + 88
-            TABLEX(7) = TABLEX(5) + 88
+            TABLEX(7) = TABLEX(6) + 88
 
             ' PR offsets for this section: J16 is the depth (stride 10), J17 the reaction totals
             ' (stride 4), J25 the first table value, and J23 and J24 are Nmax and Rmax in a
@@ -361,7 +361,7 @@ Partial Public Class GOPRI
                 If RCX1 <= 18 Then
                     .DrawString(" l/r ≦ 18", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ 140 × ( σHa ／ 140 ) × " & PR(17)
-                    DAT5 = "＝ 140 × ( " & PR(36) & " ／ 140 ) × " & PR(17)
+                    DAT5 = "＝ 140 × ( " & PR(26) & " ／ 140 ) × " & PR(17)
                 ElseIf RCX1 <= 92 Then
                     .DrawString("  18 ＜ l/r ≦ 92", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ { 140 － 0.82 × (l/r - 18) } × (σHa ／ 140) ×" & PR(17)
@@ -369,7 +369,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 92 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ { 1200000 ／ [ 6700 ＋ (l/r)^2 ] } × ( σHa ／ 140 ) ×" & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT28 & "／" & PR(J12) & ")^2 } × (" & PR(26) & "／140) ×" & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 6700 ＋ (" & DAT28 & "／" & PR(J12) & ")^2 ] } × (" & PR(26) & "／140) ×" & PR(17)
                     ' LINE3 carries over to the N/A fraction in the stress check, so this width
                     ' also sets where N and A are placed there.
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 6700 ＋ (l/r)", FONTAP).Width
@@ -381,7 +381,7 @@ Partial Public Class GOPRI
                 If RCX1 <= 16 Then
                     .DrawString(" l/r ≦ 16", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ 185 × ( σHa ／ 185 ) × " & PR(17)
-                    DAT5 = "＝ 185 × ( " & PR(25) & " ／ 185) × " & PR(17)
+                    DAT5 = "＝ 185 × ( " & PR(26) & " ／ 185) × " & PR(17)
                 ElseIf RCX1 <= 79 Then
                     .DrawString("  16 ＜ l/r ≦ 79", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ { 185 － 1.2 × (l/r - 16) } × (σHa ／ 185) ×" & PR(17)
@@ -389,7 +389,7 @@ Partial Public Class GOPRI
                 Else
                     .DrawString(" 79 ＜ l/r ", FONTAP, Brushes.Black, TABSET(5), Y5 + 0)
                     DAT4 = "σa ＝ { 1200000 ／ [ 5000 ＋ (l/r)^2 ] } × ( σHa ／ 185 ) × " & PR(17)
-                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT28 & "／" & PR(J12) & ")^2 } × (" & PR(26) & "／185) ×" & PR(17)
+                    DAT5 = "＝ { 1200000 ／ [ 5000 ＋ (" & DAT28 & "／" & PR(J12) & ")^2 ] } × (" & PR(26) & "／185) ×" & PR(17)
                     LINE3 = .MeasureString("σHNa ＝ { 1200000 ／ [ 5000 ＋ (l/r)", FONTAP).Width
                     LINE4 = .MeasureString("＝ { 1200000 ／ [ 5000 ＋ ( " & DAT28 & " ／　" & PR(J12) & " ) ", FONTAP).Width
                 End If
