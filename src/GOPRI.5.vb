@@ -177,9 +177,9 @@ Partial Public Class GOPRI
                             Case "No.  XX"
                                 wk = "No. " & BPNON
                             Case "XX/TT"
-                                ' In this position the total form puts spaces around the slash.
-                                ' The other positions draw the numbers with no spaces.
-                                wk = BPNON & " / " & BPNOM
+                                ' As in the other positions, the total form draws the numbers
+                                ' with no spaces around the slash.
+                                wk = BPNON & "/" & BPNOM
                         End Select
 
                         .DrawString(wk, FONTB, Brushes.Black, LOCATIONXY(0), LOCATIONXY(1), stringFormat02)
