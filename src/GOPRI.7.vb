@@ -443,21 +443,21 @@ Partial Public Class GOPRI
                 Case 9 To 14
                     I95 = I8 - 6
                 Case 15 To 20
-                    I95 = I8 - 6
+                    I95 = I8 - 12
                 Case 21 To 26
-                    I95 = I8 - 6
+                    I95 = I8 - 18
                 Case 27 To 32
-                    I95 = I8 - 6
+                    I95 = I8 - 24
                 Case 33 To 38
-                    I95 = I8 - 6
+                    I95 = I8 - 30
                 Case 39 To 44
-                    I95 = I8 - 6
+                    I95 = I8 - 36
                 Case 45 To 50
-                    I95 = I8 - 6
+                    I95 = I8 - 42
                 Case 51 To 56
-                    I95 = I8 - 6
+                    I95 = I8 - 48
                 Case 57 To 62
-                    I95 = I8 - 6
+                    I95 = I8 - 54
             End Select
 
             KUKEICaseNo2 = I95
@@ -480,19 +480,19 @@ Partial Public Class GOPRI
                     Case 23 To 36
                         I95 = I8 - 20
                     Case 37 To 50
-                        I95 = I8 - 28
+                        I95 = I8 - 34
                     Case 51 To 64
-                        I95 = I8 - 42
+                        I95 = I8 - 48
                     Case 65 To 78
-                        I95 = I8 - 56
+                        I95 = I8 - 62
                     Case 79 To 92
-                        I95 = I8 - 70
+                        I95 = I8 - 76
                     Case 93 To 106
-                        I95 = I8 - 84
+                        I95 = I8 - 90
                     Case 107 To 120
-                        I95 = I8 - 98
+                        I95 = I8 - 104
                     Case 121 To 134
-                        I95 = I8 - 112
+                        I95 = I8 - 118
                 End Select
 
                 KUKEICaseNo1 = I95
@@ -546,19 +546,19 @@ Partial Public Class GOPRI
             Else
                 Select Case I8
                     Case 21 To 34
-                        I95 = I8 - 26
+                        I95 = I8 - 18
                     Case 35 To 48
-                        I95 = I8 - 40
+                        I95 = I8 - 32
                     Case 49 To 62
-                        I95 = I8 - 54
+                        I95 = I8 - 46
                     Case 63 To 76
-                        I95 = I8 - 68
+                        I95 = I8 - 60
                     Case 77 To 90
-                        I95 = I8 - 82
+                        I95 = I8 - 74
                     Case 91 To 104
-                        I95 = I8 - 96
+                        I95 = I8 - 88
                     Case 105 To 118
-                        I95 = I8 - 110
+                        I95 = I8 - 102
                 End Select
 
                 KUKEICaseNo1 = I95
