@@ -593,6 +593,9 @@ Partial Public Class GOPRI
                     MessageBox.Show(ex.Message)
 
                 End Try
+                PrintPreviewControl1.InvalidatePreview()
+                PrintPreviewControl1.Visible = True
+                PrintPreviewControl1.Columns = 1
         End Select
     End Sub
 End Class
