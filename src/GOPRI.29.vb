@@ -200,7 +200,7 @@ Partial Public Class GOPRI
                 DAT10 = "＝ " & PR(J14) & " N/mm^2  <  τab ＝ " & DAT3 & " N/mm^2  ------ OK "         '判定
             End If
 
-            LINE5 = .MeasureString(DAT1, FONTAP).Width
+            LINE5 = Math.Max(.MeasureString(DAT1, FONTAP).Width, .MeasureString(DAT2, FONTAP).Width)
             LINE8 = .MeasureString(("＝ " & PR(J14) & " N/mm "), FONTAP).Width
             LINE9 = .MeasureString(("＝ " & PR(J14) & " N/mm    <  τab ＝ " & DAT3 & " N/mm "), FONTAP).Width
 
