@@ -117,4 +117,29 @@ Public Class OvalTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Form10BeamUnderEqualEndLoadsAndTheLowestStrutUnderTheBottomSpan()
+        Fresh.Start()
+        ' 15 m rule, excavation 19 m: levels at 16 and 18 m both take the overburden down to 15 m.
+        Report.Put(Project) : Report.Put(5, 1, 29, 19, 126, 11) : NEWF = 99999
+        NEW6 = 999
+        Using answers As New Dialogs(), f6 As New Form6()
+            f6.Show()
+            Enter(f6, "18")
+            f6.TextBoxKIRI0(0).Text = "16"
+            f6.Button601.PerformClick()
+        End Using
+        Using answers As New Dialogs(), f As New Form10()
+            f.Show()
+            f.Button1003.PerformClick()
+            ' w = 0.4·(292 + 10) = 120.8 at both levels gives the frame value 353.374 (as 23 gives 67.281)
+            ' at both ends of the 2 m beam: M = 353.374·2²/8 at mid-span, σ = M·1e6/472000.
+            Assert.Equal({"353.374", "353.374"}, {f.TextBoxKEKKA(0, 2).Text, f.TextBoxKEKKA(1, 2).Text})
+            Assert.Equal({"176.687", "374.34"}, {f.TextBoxKEKKA(0, 4).Text, f.TextBoxKEKKA(0, 5).Text})
+            ' The lowest strut: 2/6·(353.374 + 2·353.374) from the beam, the bottom span's whole load
+            ' 1/2·(0 + 353.374) (nothing at 19 m, where DOATU gives no pressure) and Nt 50.
+            Assert.Equal("580.060", f.TextBoxKEKKA(1, 7).Text)
+        End Using
+    End Sub
+
 End Class

@@ -17,6 +17,20 @@ Public Class ReportTests
             Next
             Assert.Empty(answers.Seen)
         End Using
+        ' 印刷 of one page prints the routine its preview shows, also in the fourth section.
+        Report.Project(2, False, True, True, True)
+        Using answers As New Dialogs(), g = Report.Open()
+            Dim printed As New List(Of Integer)
+            For Each prop In GetType(GOPRI).GetProperties(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.PropertyType Is GetType(PrintDocument))
+                Dim doc = CType(prop.GetValue(g), PrintDocument)
+                doc.PrintController = New PreviewPrintController()
+                AddHandler doc.EndPrint, Sub() printed.Add(Report.Number(g, doc))
+            Next
+            g.NumericUpDown1.Value = 40
+            Dim previewed = Report.Number(g, g.PrintPreviewControl1.Document)
+            g.Button4.PerformClick()
+            Assert.Equal({10, 10}, {previewed, printed.Last()})
+        End Using
     End Sub
 
     <Fact>

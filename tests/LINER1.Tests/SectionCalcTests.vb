@@ -104,6 +104,23 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
+    Public Sub OkRefusesMoreThanTenSectionsAndANonNumericJointPlate()
+        Inputs(2)
+        Using answers As New Dialogs(), f As New Form5()
+            f.Show()
+            f.TextBox501.Text = "11"
+            f.Button501.PerformClick()
+            f.TextBox501.Text = "1" : f.TextBox1.Text = "5" : f.CheckedListBox1.SelectedIndex = 2
+            f.RadioButton1.PerformClick() : f.CheckedListBox11.SelectedIndex = 5 : f.TextBox2.Text = "1.5"
+            f.TextBox21.Text = "1" : f.TextBox22.Text = "2" : f.TextBox23.Text = "t9" : f.TextBox24.Text = "4"
+            f.Button501.PerformClick()
+            Assert.Equal({"断面数は10以下です", "第1断面の継手板厚は0以上です"}, answers.Seen)
+            Assert.True(f.Visible)
+        End Using
+        Assert.Equal(0.0, Fresh.Stored(13))
+    End Sub
+
+    <Fact>
     Public Sub CancelLeavesForAVisibleMainMenuWithoutSaving()
         Inputs(1)
         Using answers As New Dialogs(), f As New Form5()
