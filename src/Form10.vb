@@ -180,10 +180,10 @@ Partial Public Class Form10
         IntAPIProcPtr = GetWindowLong(Me.Handle, -6)
         IntCurThreadId = GetCurrentThreadId()
         CBTProcPtr = AddressOf CBTProc
-        ' Hook type 5 is WH_CBT, limited to this thread. It is installed before MsgBox so that
+        ' The CBT hook is limited to this thread. It is installed before MsgBox so that
         ' CBTProc sees the message box being created. If the hook returns 0, no box is shown and
         ' the test below uses whatever Msg already holds.
-        intHookProcHandle = SetWindowsHookEx(5, CBTProcPtr, IntAPIProcPtr, IntCurThreadId)
+        intHookProcHandle = SetWindowsHookEx(WH_CBT, CBTProcPtr, IntAPIProcPtr, IntCurThreadId)
         If intHookProcHandle <> 0 Then
             Msg = MsgBox("計算終了ＯＫ", MsgBoxStyle.YesNo)
         End If

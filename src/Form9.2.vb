@@ -168,10 +168,9 @@ Partial Public Class Form9
         Dim intThreadId As Integer
         intThreadId = GetCurrentThreadId()
 
-        ' 5 is WH_CBT; the hook is set on this thread before MsgBox so CBTProc sees the box being
-        ' created.
+        ' The hook is set on this thread before MsgBox so CBTProc sees the box being created.
         hookProcDelegate = AddressOf CBTProc
-        intHookProcHandle = SetWindowsHookEx(5, hookProcDelegate, hWnd, intThreadId)
+        intHookProcHandle = SetWindowsHookEx(WH_CBT, hookProcDelegate, hWnd, intThreadId)
 
         If intHookProcHandle Then
             Msg = MsgBox("計算終了ＯＫ", MsgBoxStyle.YesNo)
