@@ -263,7 +263,7 @@ Partial Public Class GOPRI
         LINE1 = e.Graphics.MeasureString("Ｐa ", FONTAP).Width
         LINE2 = e.Graphics.MeasureString("Ｐa ＝ ", FONTAP).Width
         LINE3 = e.Graphics.MeasureString(" ２・Ｅ・Ｉ ", FONTAP).Width
-        DAT1 = "　2 × " + PR(23) + " × " + PR(879 + I * 20 + 1) + "  "
+        DAT1 = "　2 × " + PR(23) + " × " + PR(880 + I * 20) + "  "
         DAT5 = DAT2 + "^3"
         ' The value printed in the denominator is D(3)·500. For example, 3.2 gives "1,600".
         DAT2 = Format(D(3) * 500, "  ###,##0  ^3")
