@@ -32,7 +32,7 @@ Partial Public Class GOPRI
 
             ' Each section owns a fixed-stride block in PR (35, 20 or 50 entries). For example,
             ' SECNO = 2 gives I = 1, so J9 = 1084 + 50 = 1134.
-            J6 = 440 + I * 35           '節点番号
+            J6 = 440 + I * 35           'q
             J7 = 246 + I * 20           '入力相対座標
             J8 = 247 + I * 20           '板厚(t mm)
             J9 = 1084 + I * 50          'せん断 
