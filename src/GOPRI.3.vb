@@ -215,16 +215,9 @@ Partial Public Class GOPRI
                             PrintDocument6.DefaultPageSettings = PPrintSetting
                             PrintDocument8.DefaultPageSettings = PPrintSetting
                         Next
-                        ' If every section is short, the second loop would have nothing to do. The
-                        ' preview is refreshed with PageSet and Me.Show, and the method returns
-                        ' here.
-                        If D(10) = F9A Then
-                            PageSet()
-                            Me.Show()
-                            Exit Sub
-                        End If
-                        ' The remaining sections also get PrintDocument7. If D(10) is below F9A,
-                        ' this loop runs zero times.
+                        ' The remaining sections also get PrintDocument7. If D(10) is at or below
+                        ' F9A, this loop runs zero times and the preview is refreshed as in the
+                        ' other branches.
                         For SECNO = F9A + 1 To D(10)
                             PrintDocument4.DefaultPageSettings = PPrintSetting
                             PrintDocument5.DefaultPageSettings = PPrintSetting
@@ -303,13 +296,6 @@ Partial Public Class GOPRI
                             PrintDocument24.DefaultPageSettings = PPrintSetting
                             PrintDocument25.DefaultPageSettings = PPrintSetting
                         Next
-                        ' Same early return as in mode 1. When D(10) = F9A, PageSet and Me.Show
-                        ' run before the return.
-                        If D(10) = F9A Then
-                            PageSet()
-                            Me.Show()
-                            Exit Sub
-                        End If
                         ' The remaining mode 2 sections use the full fourteen-document set.
                         For SECNO = F9A + 1 To D(10)
                             SEC = SECNO - 1
@@ -408,13 +394,6 @@ Partial Public Class GOPRI
                             PrintDocument30.DefaultPageSettings = PPrintSetting
                             PrintDocument32.DefaultPageSettings = PPrintSetting
                         Next
-                        ' Same early return as in the other modes. When D(10) = F9A, the preview
-                        ' is refreshed before the return.
-                        If D(10) = F9A Then
-                            PageSet()
-                            Me.Show()
-                            Exit Sub
-                        End If
                         ' The remaining mode 3 sections add PrintDocument7 and PrintDocument21
                         ' back, making thirteen documents.
                         For SECNO = F9A + 1 To D(10)

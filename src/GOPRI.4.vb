@@ -66,7 +66,6 @@ Partial Public Class GOPRI
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument5.DefaultPageSettings = PPrintSetting : PrintDocument6.DefaultPageSettings = PPrintSetting : PrintDocument8.DefaultPageSettings = PPrintSetting
 
                         Next SECNO
-                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         ' This loop runs only when D(10) is greater than F9A. Those later sections
                         ' also receive PrintDocument7.
                         For SECNO = F9A + 1 To D(10)
@@ -129,7 +128,6 @@ Partial Public Class GOPRI
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument9.DefaultPageSettings = PPrintSetting : PrintDocument10.DefaultPageSettings = PPrintSetting : PrintDocument11.DefaultPageSettings = PPrintSetting : PrintDocument24.DefaultPageSettings = PPrintSetting _
                             : PrintDocument25.DefaultPageSettings = PPrintSetting
                         Next SECNO
-                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         For SECNO = F9A + 1 To D(10)
                             SEC = SECNO - 1
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument9.DefaultPageSettings = PPrintSetting : PrintDocument10.DefaultPageSettings = PPrintSetting : PrintDocument7.DefaultPageSettings = PPrintSetting : PrintDocument11.DefaultPageSettings = PPrintSetting _
@@ -192,7 +190,6 @@ Partial Public Class GOPRI
      : PrintDocument30.DefaultPageSettings = PPrintSetting : PrintDocument32.DefaultPageSettings = PPrintSetting
 
                         Next SECNO
-                        If D(10) = F9A Then PageSet() : Me.Show() : Exit Sub
                         For SECNO = F9A + 1 To D(10)
                             SEC = SECNO - 1
                             PrintDocument4.DefaultPageSettings = PPrintSetting : PrintDocument5.DefaultPageSettings = PPrintSetting : PrintDocument6.DefaultPageSettings = PPrintSetting : PrintDocument7.DefaultPageSettings = PPrintSetting : PrintDocument8.DefaultPageSettings = PPrintSetting
