@@ -170,11 +170,11 @@ Partial Public Class Form10
         I6 = D(40)
         '
         For I = 0 To I3
-            ' SB(I) becomes the 1-based index of the first HS value greater than KIRI(I,5), and
-            ' stays 0 if no HS value is greater. For example, HS = 3, 7, 12 with depth 5 gives SB
-            ' = 2.
+            ' SB(I) becomes the 1-based index of the first HS value greater than KIRI(I,5), or of
+            ' the last layer if no HS value is greater. For example, HS = 3, 7, 12 with depth 5
+            ' gives SB = 2.
             For I1 = 0 To I2
-                If KIRI(I, 5) < HS(I1) Then
+                If KIRI(I, 5) < HS(I1) Or I1 = I2 Then
                     SB(I) = I1 + 1
                     Exit For
                 End If
@@ -183,7 +183,7 @@ Partial Public Class Form10
         For I = 0 To I3
             For I1 = 0 To I2
                 ' SB(10) is the same lookup done for D(26).
-                If D(26) < HS(I1) Then
+                If D(26) < HS(I1) Or I1 = I2 Then
                     SB(10) = I1 + 1
                     Exit For
                 End If

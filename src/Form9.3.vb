@@ -113,11 +113,11 @@ Partial Public Class Form9
 				DT(I, 9) = CDbl(2 * DT(I, 5) * Math.Tan((45 - DT(I, 4) / 2) * Math.PI / 180))
 			Next I
 		End If
-		' SN(I) is the 1-based index of the first layer with HS(I1) ≥ H(I,12). It stays 0 from the
-		' reset when H(I,12) lies below every HS.
+		' SN(I) is the 1-based index of the first layer with HS(I1) ≥ H(I,12). A depth below every
+		' HS lies in the last layer.
 		For I = 0 To I3
 			For I1 = 0 To I2
-				If H(I, 12) <= HS(I1) Then
+				If H(I, 12) <= HS(I1) Or I1 = I2 Then
 					SN(I) = I1 + 1
 					Exit For
 				End If
@@ -259,7 +259,7 @@ Partial Public Class Form9
 					MN(I, 13) = CDbl(MN(I, 5) * AIZ(I, 15))
 					MN(I, 14) = CDbl(MN(I, 6) * AIZ(I, 13))
 					MN(I, 19) = CDbl(MN(I, 7) * AIZ(I, 15))
-					MN(I, 20) = CDbl(MN(I, 2) * AIZ(I, 13))
+					MN(I, 20) = CDbl(MN(I, 8) * AIZ(I, 13))
 					MN(I, 25) = CDbl(MN(I, 0) * AIZ(I, 13) / 2 + Math.Abs(MN(I, 5)) * AIZ(I, 15) / H(I, 14))
 					MN(I, 26) = CDbl(MN(I, 2) * AIZ(I, 13) / 2 + Math.Abs(MN(I, 7)) * AIZ(I, 15) / H(I, 14))
 					U1 = SL(I, 0) / 2

@@ -100,8 +100,8 @@ Public Class OvalTests
     <Fact>
     Public Sub Form10TakesTheOverburdenDownTo15mUnderThe15mRule()
         Fresh.Start()
-        ' 15 m rule, excavation 19 m: 11 m of the second layer lie above 15 m.
-        Report.Put(Project) : Report.Put(5, 1, 29, 19, 126, 11) : NEWF = 99999
+        ' 15 m rule, excavation 20 m, the bottom of the last layer: 11 m of the second layer lie above 15 m.
+        Report.Put(Project) : Report.Put(5, 1, 29, 20, 126, 11) : NEWF = 99999
         NEW6 = 999
         Using answers As New Dialogs(), f6 As New Form6()
             f6.Show()
