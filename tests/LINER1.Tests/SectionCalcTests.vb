@@ -29,15 +29,16 @@ Public Class SectionCalcTests
 
     ''' <summary>
     ''' Enters the sections on Form5 as a user does (two: 5 m without a ring, 8 m with H-250 every
-    ''' 1.5 m; else 1 m, 2 m, ... without rings; liner plate t=4.0) and answers OK's question with Yes.
+    ''' 1.5 m; else 1 m, 2 m, ... without rings; liner plate t=4.0 or the plate row given) and answers
+    ''' OK's question with Yes.
     ''' </summary>
-    Private Shared Sub Form5Ok(sections As Integer)
+    Private Shared Sub Form5Ok(sections As Integer, Optional plate As Integer = 2)
         Using answers As New Dialogs("Yes"), f As New Form5()
             f.Show()
             f.TextBox501.Text = sections.ToString()
             For k = 1 To sections
                 CType(f.Controls("TextBox" & 2 * k - 1), TextBox).Text = If(sections = 2, {"5", "8"}(k - 1), k.ToString())
-                CType(f.Controls("CheckedListBox" & k), CheckedListBox).SelectedIndex = 2
+                CType(f.Controls("CheckedListBox" & k), CheckedListBox).SelectedIndex = plate
                 CType(f.Controls("RadioButton" & 2 * k), RadioButton).PerformClick()
             Next
             If sections = 2 Then
@@ -156,10 +157,11 @@ Public Class SectionCalcTests
     End Sub
 
     <Fact>
-    Public Sub ASectionBelowTheFirstLayerTakesItsLayersCoefficient()
+    Public Sub ASectionBelowTheFirstLayerTakesItsLayersCoefficientAndBelowTheLastTheLastLayers()
         Inputs(1)
-        ' Layers 1 m and 9 m (γ 18); sections at 1, 2 and 3 m: the third lies in layer 2, not "layer 3".
-        D(9) = 2 : DT(0, 0) = 1 : DT(0, 6) = 1 : DT(1, 0) = 9 : DT(1, 2) = 18 : DT(1, 6) = 9 : HS(0) = 1 : HS(1) = 10
+        ' Layers 1 m and 1.5 m (γ 18); sections at 1, 2 and 3 m: the third lies below both layers and
+        ' takes layer 2's coefficient and weight, not "layer 3"'s.
+        D(9) = 2 : DT(0, 0) = 1 : DT(0, 6) = 1 : DT(1, 0) = 1.5 : DT(1, 2) = 18 : DT(1, 6) = 1.5 : HS(0) = 1 : HS(1) = 2.5
         Dim n = FreeFile()
         FileOpen(n, savefile, OpenMode.Random)
         FilePut(n, D(9), 12)
@@ -199,11 +201,12 @@ Public Class SectionCalcTests
     <Fact>
     Public Sub CalculationOfTenOvalSectionsRuns()
         Inputs(3)
-        Form5Ok(10)
+        Form5Ok(10, 8)
         Using f As New Form9()
             f.Show()
             f.Button903.PerformClick()
             Assert.Equal(0.5 * (18 * 10 + 10) * 1.5, MN(9, 37), 9)  ' N = p a/2 at 10 m
+            Assert.Equal(MN(9, 37) * 1000 / 11000, SL(9, 5), 9)     ' σ = N/A, P6 plate A = 11000 mm²/m
             Assert.Equal(MN(9, 25), Fresh.Stored(1080 + 50 * 9 + 25))
         End Using
     End Sub
