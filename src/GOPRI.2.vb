@@ -224,12 +224,12 @@ Partial Public Class GOPRI
             Next
             J = J + 10
         Next
-        J = 2860
+        J = 2857
         For I = 0 To 9
             For I1 = 0 To 3
                 FileGet(filenum, RA(I, I1), J + I1)
             Next
-            J = J + 3
+            J = J + 4
         Next
         F0 = D(1)
         F1 = D(2)
@@ -438,20 +438,20 @@ Partial Public Class GOPRI
             Case 1
 
                 If F9A = 0 Then
-                    PPP = 0 : For I = 1 To D(10) : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 5 _
+                    PPP = 0 : For I = 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 5 _
                         : PageCount(0) = PageCount(0) + 5 : Next I
                 ElseIf F9A = 10 Then
-                    PPP = 10 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 4 _
+                    PPP = 10 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 4 _
                         : PageCount(0) = PageCount(0) + 4 : Next I
                 Else
                     PPP = F9A
                     ' Sections 1 to F9A get the short layout and the rest the long one. The count
                     ' F9A, not which sections had H(I - 1, 2) = 0, decides this, and the contents
                     ' list below follows the same split.
-                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 4 _
+                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 4 _
                         : PageCount(0) = PageCount(0) + 4 : Next I
                     If D(10) <> F9A Then
-                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 5 _
+                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 5 _
                         : PageCount(0) = PageCount(0) + 5 : Next I
                     End If
                 End If
@@ -459,17 +459,17 @@ Partial Public Class GOPRI
             Case 2
 
                 If F9A = 0 Then
-                    PPP = 100 : For I = 1 To D(10) : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 14 _
+                    PPP = 100 : For I = 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 14 _
                         : PageCount(0) = PageCount(0) + 14 : Next I
                 ElseIf F9A = 10 Then
-                    PPP = 110 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 6 _
+                    PPP = 110 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 6 _
                         : PageCount(0) = PageCount(0) + 6 : Next I
                 Else
                     PPP = F9A + 100
-                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 6 _
+                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 6 _
                         : PageCount(0) = PageCount(0) + 6 : Next I
                     If D(10) <> F9A Then
-                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 14 _
+                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 14 _
                         : PageCount(0) = PageCount(0) + 14 : Next I
                     End If
                 End If
@@ -480,14 +480,14 @@ Partial Public Class GOPRI
                     PPP = 200 : For I = 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 13 _
                         : PageCount(0) = PageCount(0) + 13 : Next I
                 ElseIf F9A = 10 Then
-                    PPP = 210 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 11 _
+                    PPP = 210 : For I = 1 To 10 : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 11 _
                         : PageCount(0) = PageCount(0) + 11 : Next I
                 Else
                     PPP = F9A + 200
-                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 11 _
+                    For I = 1 To F9A : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 11 _
                         : PageCount(0) = PageCount(0) + 11 : Next I
                     If D(10) <> F9A Then
-                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(1) = PAGEONE(I1) + 13 _
+                        For I = F9A + 1 To D(10) : I1 = I - 1 : PAGEONE(I) = PAGEONE(I1) + 13 _
                         : PageCount(0) = PageCount(0) + 13 : Next I
                     End If
                 End If

@@ -144,6 +144,20 @@ Public Class ReportTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub SaveAsAfterTheReportKeepsTheSupportReactions()
+        Report.Project(3, False)
+        Report.Put(2857, 12.5, 2860, 99)                                        ' RA(0, 0), RA(0, 3)
+        Using answers As New Dialogs(), g = Report.Open()
+        End Using
+        Dim saved = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".LIR")
+        Using answers As New Dialogs(saved), menu As New Form1()
+            menu.Show()
+            menu.MenuItem7.PerformClick()                                       ' 名前を付けて保存
+        End Using
+        Assert.Equal({12.5, 99.0}, {Fresh.Stored(2857, saved), Fresh.Stored(2860, saved)})
+    End Sub
+
     Private Shared Function RightmostInk(width As Integer, height As Integer, ink As Func(Of Integer, Integer, Boolean)) As Integer
         For x As Integer = width - 1 To 0 Step -1
             For y As Integer = 0 To height - 1 Step 2
