@@ -538,9 +538,14 @@ Partial Public Class GOPRI
         ' GRAPPATHL image.
         PLANXX1 = PLANX1 / VIEWSCALE
         PLANYY1 = PLANY1 / VIEWSCALE
-        ' This list starts at 0.2, so a VIEWSCALE below 0.2 gets no scale here, although the
-        ' GRAPPATH image in VIEW1 would be scaled.
-        If VIEWSCALE = 0.2 Then
+        ' The list holds the same steps as VIEW1.
+        If VIEWSCALE = 0.05 Then
+            gl.ScaleTransform(0.05, 0.05)
+        ElseIf VIEWSCALE = 0.1 Then
+            gl.ScaleTransform(0.1, 0.1)
+        ElseIf VIEWSCALE = 0.15 Then
+            gl.ScaleTransform(0.15, 0.15)
+        ElseIf VIEWSCALE = 0.2 Then
             gl.ScaleTransform(0.2, 0.2)
         ElseIf VIEWSCALE = 0.25 Then
             gl.ScaleTransform(0.25, 0.25)
@@ -581,9 +586,14 @@ Partial Public Class GOPRI
         ' The same offset rule applies, using PLANX2 and PLANY2 for the GRAPPATHR image.
         PLANXX2 = PLANX2 / VIEWSCALE
         PLANYY2 = PLANY2 / VIEWSCALE
-        ' As in VIEW2, a VIEWSCALE below 0.2 or off the listed steps leaves the identity
-        ' transform.
-        If VIEWSCALE = 0.2 Then
+        ' As in VIEW2, a VIEWSCALE off the listed steps leaves the identity transform.
+        If VIEWSCALE = 0.05 Then
+            gr.ScaleTransform(0.05, 0.05)
+        ElseIf VIEWSCALE = 0.1 Then
+            gr.ScaleTransform(0.1, 0.1)
+        ElseIf VIEWSCALE = 0.15 Then
+            gr.ScaleTransform(0.15, 0.15)
+        ElseIf VIEWSCALE = 0.2 Then
             gr.ScaleTransform(0.2, 0.2)
         ElseIf VIEWSCALE = 0.25 Then
             gr.ScaleTransform(0.25, 0.25)
